@@ -4,7 +4,6 @@ Imports CrystalDecisions.CrystalReports.Engine
 Imports CrystalDecisions.Shared
 Imports VSFlex8U
 Imports ADODB
-Imports ADODB.DataTypeEnum
 Imports System.Runtime.InteropServices
 Public Class Frm_Vaccin
     ''' <summary>

@@ -1,6 +1,5 @@
 Option Strict Off
 Imports System.Data.SqlClient
-Imports ADODB.DataTypeEnum
 
 Partial Public Class Frm_baby_Check
     Inherits System.Windows.Forms.Form

@@ -1,0 +1,122 @@
+Imports System.Reflection
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Drives the program as it runs: all UI work on one long-lived thread (default form instances
+''' are kept per thread), logged in once through FrmLogin. Message boxes that a step shows are
+''' closed by a timer and their texts handed back.
+''' </summary>
+Friend Module Ui
+    Private invoker As Control
+    Private thrown As Exception
+
+    Private Sub Start()
+        Dim ready As New ManualResetEventSlim
+        Dim t As New Thread(Sub()
+                                ' An exception in an event handler is kept for the step that raised it.
+                                AddHandler Application.ThreadException, Sub(sender, e) thrown = e.Exception
+                                invoker = New Control
+                                invoker.CreateControl()
+                                Dim handle = invoker.Handle
+                                ready.Set()
+                                Application.Run()
+                            End Sub)
+        t.SetApartmentState(ApartmentState.STA)
+        t.IsBackground = True
+        t.Start()
+        ready.Wait()
+    End Sub
+
+    ''' <summary>Runs the step on the UI thread and hands back what it throws.</summary>
+    Public Sub Run(ByVal steps As Action)
+        If invoker Is Nothing Then Start()
+        Dim failure As Exception = Nothing
+        invoker.Invoke(Sub()
+                           Try
+                               steps()
+                           Catch ex As Exception
+                               failure = ex
+                           End Try
+                       End Sub)
+        If failure Is Nothing Then failure = thrown
+        thrown = Nothing
+        If failure IsNot Nothing Then Throw New TargetInvocationException(failure.Message, failure)
+    End Sub
+
+    Public Function Run(Of T)(ByVal steps As Func(Of T)) As T
+        Dim result As T
+        Run(Sub() result = steps())
+        Return result
+    End Function
+
+    ''' <summary>Runs the step; each message box or input box it shows is answered, and its text kept.</summary>
+    Public Function Messages(ByVal steps As Action, ByVal ParamArray answers() As String) As List(Of String)
+        Dim seen As New List(Of String)
+        Dim left As New Queue(Of String)(answers)
+        Run(Sub()
+                Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
+                AddHandler timer.Tick, Sub() Answer(seen, left)
+                timer.Start()
+                Try
+                    steps()
+                Finally
+                    timer.Dispose()
+                End Try
+            End Sub)
+        Return seen
+    End Function
+
+    Private Sub Answer(ByVal seen As List(Of String), ByVal answers As Queue(Of String))
+        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+            If Not f.Modal Then Continue For
+            Dim textField = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+            If textField IsNot Nothing Then
+                seen.Add(CStr(textField.GetValue(f)))
+                f.Close()
+                Continue For
+            End If
+            Dim box = AllControls(f).OfType(Of TextBox)().FirstOrDefault()
+            If box IsNot Nothing AndAlso f.GetType().Assembly IsNot GetType(WelleDor.FrmLogin).Assembly Then
+                seen.Add(f.Text)
+                box.Text = If(answers.Count > 0, answers.Dequeue(), "")
+                f.DialogResult = DialogResult.OK
+            End If
+        Next
+    End Sub
+
+    ''' <summary>The program's default form instances (of the UI thread).</summary>
+    Public ReadOnly Property Forms As WelleDor.My.MyProject.MyForms
+        Get
+            Return WelleDor.My.MyProject.Forms
+        End Get
+    End Property
+
+    Public Function AllControls(ByVal parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(AllControls(c)))
+    End Function
+
+    ''' <summary>Logs in as the user of db/, as the program starts; the main window is then open.</summary>
+    Public Sub Login()
+        If Run(Function() Forms.FrmWelleDor.Visible) Then Return
+        Run(Sub()
+                Dim db = Environment.GetEnvironmentVariable("WELLEDOR_DB")
+                If Not String.IsNullOrEmpty(db) Then WelleDor.My.MySettings.Default.Database = db
+                Forms.FrmLogin.Show()
+                Forms.FrmLogin.txtUser.Text = "admin"
+                Forms.FrmLogin.txtPassword.Text = "admin"
+                Forms.FrmLogin.BtnLogin.PerformClick()
+            End Sub)
+    End Sub
+
+    ''' <summary>Clicks the main window's menu item whose text contains the words; returns the form it opened.</summary>
+    Public Function Open(Of T As Form)(ByVal menu As String, ByVal item As String, ByVal ParamArray answers() As String) As T
+        Login()
+        Messages(Sub()
+                     Dim top = Forms.FrmWelleDor.MenuStrip1.Items.Cast(Of ToolStripMenuItem)().First(Function(m) m.Text.Contains(menu))
+                     top.DropDownItems.Cast(Of ToolStripItem)().First(Function(m) m.Text.Contains(item)).PerformClick()
+                 End Sub, answers)
+        Return Run(Function() Application.OpenForms.OfType(Of T)().Last())
+    End Function
+End Module
