@@ -53,11 +53,25 @@ Friend Module Ui
 
     ''' <summary>Runs the step; each message box or input box it shows is answered, and its text kept.</summary>
     Public Function Messages(ByVal steps As Action, ByVal ParamArray answers() As String) As List(Of String)
+        Return Dialogs(steps, Nothing, answers)
+    End Function
+
+    ''' <summary>
+    ''' As Messages; besides, each modal form of the program that the step opens (a picker, say) is
+    ''' handed once to the handler, which works it as a user would (and closes it).
+    ''' </summary>
+    Public Function Dialogs(ByVal steps As Action, ByVal handler As Action(Of Form), ByVal ParamArray answers() As String) As List(Of String)
         Dim seen As New List(Of String)
         Dim left As New Queue(Of String)(answers)
+        Dim handled As New HashSet(Of Form)
         Run(Sub()
                 Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
-                AddHandler timer.Tick, Sub() Answer(seen, left)
+                AddHandler timer.Tick, Sub()
+                                           For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+                                               If handler IsNot Nothing AndAlso f.Modal AndAlso f.GetType().Assembly Is GetType(WelleDor.FrmLogin).Assembly AndAlso handled.Add(f) Then handler(f)
+                                           Next
+                                           Answer(seen, left)
+                                       End Sub
                 timer.Start()
                 Try
                     steps()
@@ -92,6 +106,22 @@ Friend Module Ui
             Return WelleDor.My.MyProject.Forms
         End Get
     End Property
+
+    ''' <summary>
+    ''' Clicks a grid's data row as the mouse does: the row becomes current, then the click and
+    ''' mouse-up events, and with twice the double-click. Call it inside Run or Dialogs.
+    ''' </summary>
+    Public Sub ClickRow(ByVal grid As AxVSFlex8U.AxVSFlexGrid, ByVal row As Integer, Optional ByVal twice As Boolean = False)
+        grid.Row = row
+        Dim cell As New DataGridViewCellEventArgs(0, row - 1)
+        Raise(grid, "OnCellClick", cell)
+        Raise(grid, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        If twice Then Raise(grid, "OnCellDoubleClick", cell)
+    End Sub
+
+    Private Sub Raise(ByVal grid As Control, ByVal method As String, ByVal args As EventArgs)
+        grid.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, New Object() {args})
+    End Sub
 
     Public Function AllControls(ByVal parent As Control) As IEnumerable(Of Control)
         Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(AllControls(c)))
