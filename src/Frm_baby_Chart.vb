@@ -722,8 +722,10 @@ Public Class Frm_baby_Chart
         If IsNumeric(txtWeight.Text) Then
             ' Shows weight as a whole number with thousands separators, for example 3200 becomes
             ' 3,200 and 3.5 becomes 4. The formatted text formats to itself, so the reformat does
-            ' not loop. CDbl still reads the separated value back when saving.
+            ' not loop. CDbl still reads the separated value back when saving. The caret goes back
+            ' to the end, where the next key types.
             txtWeight.Text = Format(CDbl(txtWeight.Text), "#,##0")
+            txtWeight.SelectionStart = txtWeight.Text.Length
         End If
     End Sub
 End Class
