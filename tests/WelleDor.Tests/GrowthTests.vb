@@ -185,6 +185,28 @@ Public Class GrowthTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub AgesCountBoundariesAsDatediffDoesAndWeightPlotsInWholeKg()
+        ' 31 Jan to 1 Feb: one day, and one month boundary; 2.5 kg rounds to even, 2 kg.
+        Db.Exec("INSERT INTO AP_Baby_Chart (DT_in, Birth_Date, Book_id, Baby_ID, Weight) VALUES ('2026-02-01', '2026-01-31', 'GRW-1', 'GRW-1.01', 2500)")
+        Dim f = Open(Of FrmHealth)("Growth", "(Weight for age)", "GRW-1.01")
+        Run(Sub()
+                Assert.Equal("1", f.FG.TextMatrix(1, 1))
+                Assert.Equal({"76,517"}, Markers(f))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub HeightBandsEachHaveTheirOffset()
+        Dim heights = {59, 60, 64, 65, 75, 76, 85, 86, 105, 106, 149, 150}
+        For i = 0 To heights.Length - 1
+            Chart("GRW-1.01", 10 * i, 3000, heights(i))
+        Next
+        Dim f = Open(Of FrmHealth_heigth_for_age_Giels)("Growth", "(Height for age)", "GRW-1.01")
+        Assert.Equal({"438", "413", "392", "375", "323", "300", "253", "233", "134", "109", "-115", "-35"},
+                     Run(Function() Markers(f).Select(Function(m) m.Split(","c)(1)).ToArray()))
+    End Sub
+
     ''' <summary>Left,Top of each distinct green marker, left to right.</summary>
     Private Function Markers(ByVal f As Form) As String()
         Return f.Controls.OfType(Of Label)().Where(Function(l) l.Text = "O" AndAlso l.BackColor = Drawing.Color.Green).
