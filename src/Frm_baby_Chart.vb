@@ -577,6 +577,7 @@ Public Class Frm_baby_Chart
                         txtBar_Code.Text = .Fields("Bar_Code").Value.ToString
                         txtBaby_Barcode.Text = .Fields("Bar_Code_Baby").Value.ToString
                         txt_Baby_Name.Text = .Fields("Baby_Name").Value.ToString
+                        Birth_DT.Value = .Fields("B_Date").Value.ToString
                         AutoNumber()
                     Else
                         txtBook_Id.Text = ""
@@ -699,6 +700,7 @@ Public Class Frm_baby_Chart
                         txtBar_Code.Text = .Fields("Bar_Code").Value.ToString
                         txtBaby_Barcode.Text = .Fields("Bar_Code_Baby").Value.ToString
                         txt_Baby_Name.Text = .Fields("Baby_Name").Value.ToString
+                        Birth_DT.Value = .Fields("B_Date").Value.ToString
                         AutoNumber()
 
                     Else

@@ -73,16 +73,20 @@ Public Class GrowthTests
     <Fact>
     Public Sub FindByBarcodesBabyIdAndThePicker()
         Dim f = Open(Of Frm_baby_Chart)("Growth", "(Measurement)")
+        Db.Exec("UPDATE AP_Brith_Data_list SET B_Date = '2026-01-12' WHERE Baby_ID = 'GRW-1.01'")
         Run(Sub()
-                f.txtBar_Code.Text = "GRWBC1"
-                Press(f.txtBar_Code, Keys.Enter)
-                Assert.Equal("GRW-1.01", f.txtbaby_id.Text)
+                ' The birth date saved with a measurement is the child's.
                 f.txtbaby_id.Text = "GRW-2.02"
                 Press(f.txtbaby_id, Keys.Enter)
                 Assert.Equal({"GRW-2", "Twin B", "Mother Two"}, {f.txtBook_Id.Text, f.txt_Baby_Name.Text, f.txtName.Text})
+                Assert.Equal(New Date(2026, 1, 10), f.Birth_DT.Value.Date)
                 f.txtBaby_Barcode.Text = "GRWBB1"
                 Press(f.txtBaby_Barcode, Keys.Enter)
                 Assert.Equal({"GRW-1", "GRW-1.01"}, {f.txtBook_Id.Text, f.txtbaby_id.Text})
+                Assert.Equal(New Date(2026, 1, 12), f.Birth_DT.Value.Date)
+                f.txtBar_Code.Text = "GRWBC2"
+                Press(f.txtBar_Code, Keys.Enter)
+                Assert.Equal(3, f.FG2.Rows)
             End Sub)
         Dialogs(Sub() f.Button2.PerformClick(),
                 Sub(picker)
