@@ -43,6 +43,7 @@ Namespace AxVSFlex8U
             RowHeadersVisible = False
             SelectionMode = DataGridViewSelectionMode.FullRowSelect
             MultiSelect = False
+            AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.AllCells
         End Sub
 
         ''' <summary>The ActiveX state from the .resx; Nothing is accepted and nothing is read from it.</summary>
