@@ -23,7 +23,7 @@ Partial Public Class Frm_Check
             LoadRs(strSql, rs)
             If .RecordCount <> 0 Then
                 txtBill_no.Text = .Fields("Bill_no").Value.ToString
-                txt_dt.Text = .Fields("Bill_Dt").Value.ToString
+                txt_dt.Value = .Fields("Bill_Dt").Value.ToString
                 txtStff_Id.Text = .Fields("Stff_Id").Value.ToString
                 txtBook_Id.Text = .Fields("Book_id").Value.ToString
                 txtBar_Code.Text = .Fields("Bar_Code").Value.ToString

@@ -90,7 +90,7 @@ Partial Public Class Frm_Check
 
             Conn.Execute(" UPDATE AP_Check_list SET  TimeTh=" & Format(CDbl(Me.txt_TimeTh.Text), "") & "WHERE Bill_no= '" & SqlText(Me.txtBill_no.Text) & "'")
             Conn.Execute(" UPDATE AP_Books SET  Vaccin_No='" & SqlText(Me.txt_TimeTh.Text) & "'WHERE Bill_no= '" & SqlText(Me.txtBook_Id.Text) & "'")
-            Conn.Execute(" UPDATE AP_Books SET  Vaccin_Date='" & Format(Me.txt_Birth_Date.Value, "dd-MM-yyy") & "'WHERE Bill_no= '" & SqlText(Me.txtBook_Id.Text) & "'")
+            Conn.Execute(" UPDATE AP_Books SET  Vaccin_Date='" & Format(Me.txt_Birth_Date.Value, "MM/dd/yyyy") & "'WHERE Bill_no= '" & SqlText(Me.txtBook_Id.Text) & "'")
             ' Only the list entry at index 5 sets Vaccin_Check to 1. Any other choice, including
             ' typed text with index -1, sets it to 0.
             If txt_TimeTh.SelectedIndex = 5 Then
@@ -107,12 +107,12 @@ Partial Public Class Frm_Check
             If rscheckId.RecordCount = 0 Then
 
                 Conn.Execute("INSERT INTO  AP_Books_Item ( Bill_no, Vaccin_No, Vacin_Date) " & _
-                         " VALUES('" & SqlText(Me.txtBook_Id.Text) & "', '" & SqlText(Me.txt_TimeTh.Text) & "', '" & Format(Me.txt_dt.Value, "dd/MM/yyyy") & "')")
+                         " VALUES('" & SqlText(Me.txtBook_Id.Text) & "', '" & SqlText(Me.txt_TimeTh.Text) & "', '" & Format(Me.txt_dt.Value, "MM/dd/yyyy") & "')")
 
             Else
                 Conn.Execute("delete from AP_Books_Item WHERE Bill_no= '" & SqlText(Me.txtBook_Id.Text) & "'  and Vaccin_No= '" & SqlText(Me.txt_TimeTh.Text) & "'")
                 Conn.Execute("INSERT INTO  AP_Books_Item ( Bill_no, Vaccin_No, Vacin_Date) " & _
-                          " VALUES('" & SqlText(Me.txtBook_Id.Text) & "', '" & SqlText(Me.txt_TimeTh.Text) & "', '" & Format(Me.txt_dt.Value, "dd/MM/yyyy") & "')")
+                          " VALUES('" & SqlText(Me.txtBook_Id.Text) & "', '" & SqlText(Me.txt_TimeTh.Text) & "', '" & Format(Me.txt_dt.Value, "MM/dd/yyyy") & "')")
             End If
 
             rscheckId = Nothing

@@ -569,7 +569,6 @@ Partial Class Frm_Check
         Me.Button3.TabIndex = 442
         Me.Button3.Text = "..."
         Me.Button3.UseVisualStyleBackColor = True
-        Me.Button3.Visible = False
         '
         'txt_Place
         '

@@ -115,9 +115,19 @@ Namespace ADODB
             Return result
         End Function
 
+        ' N'..' is SQL Server's Unicode literal. PostgreSQL types it character, which a number column
+        ' refuses (Doctor_Place_id=N'4'); a plain '..' converts as SQL Server does.
+        Private Function PlainLiterals(ByVal sql As String) As String
+            Dim parts = Segments(sql)
+            For i = 0 To parts.Count - 2 Step 2
+                parts(i) = Regex.Replace(parts(i), "(?<!\w)[Nn]$", "")
+            Next
+            Return String.Concat(parts)
+        End Function
+
         Private Function TranslateStatement(ByVal sql As String) As String
             Dim limit As String = Nothing
-            Dim text = OutsideLiterals(sql,
+            Dim text = OutsideLiterals(PlainLiterals(sql),
                 Function(code)
                     Dim top = Regex.Match(code, "^\s*select\s+top\s+(\d+)\s", RegexOptions.IgnoreCase)
                     If limit Is Nothing AndAlso top.Success Then
@@ -128,6 +138,8 @@ Namespace ADODB
                     code = Regex.Replace(code, "\bdatediff\s*\(\s*(day|month|year)\s*,", "dbo.datediff('$1',", RegexOptions.IgnoreCase)
                     code = Regex.Replace(code, "\b(year|month)\s*\(", "dbo.$1(", RegexOptions.IgnoreCase)
                     code = Regex.Replace(code, "\blike\b", "ILIKE", RegexOptions.IgnoreCase)
+                    ' "HIV=1WHERE": SQL Server ends a number at a letter; PostgreSQL wants a space.
+                    code = Regex.Replace(code, "(?<![\w.])(\d+(?:\.\d+)?)(?=[A-Za-z_])(?![eE][-+]?\d)", "$1 ")
                     Return code
                 End Function)
             If limit IsNot Nothing Then text = text.TrimEnd() & " LIMIT " & limit
