@@ -199,6 +199,7 @@ Public Class CheckTests
         Dim f = Open(Of Frm_Check)("New", "Antenatal visit")
         Messages(Sub()
                      Enter(f.txtBook_Id, Book)
+                     f.txt_dt.Value = #3/25/2026#
                      f.txt_Weight.Text = "60"
                      f.txt_HearthBeat.Text = "140"
                      f.BtnSave.PerformClick()
@@ -207,6 +208,7 @@ Public Class CheckTests
         f = Open(Of Frm_Check)("Open saved", "Antenatal visit", Book & "-00001")
         Run(Sub()
                 Assert.Equal(Book & "-00001", f.txtBill_no.Text)
+                Assert.Equal(#3/25/2026#, f.txt_dt.Value.Date)
                 Assert.Equal(Mother, f.txtName.Text)
                 Assert.Equal("60", f.txt_Weight.Text)
                 Assert.Equal("140", f.txt_HearthBeat.Text)
