@@ -8,6 +8,7 @@ Public Class CheckTests
     Private Const Book As String = "CHKTEST0001"
     Private Const Code As String = "9900000000017"
     Private Const Mother As String = "ນາງ ທົດສອບ"
+    Private Const Clinic As String = "ໂຮງໝໍເອກະຊົນ"
 
     Public Sub New()
         Dispose()
@@ -20,7 +21,7 @@ Public Class CheckTests
         Next
         Db.Exec("DELETE FROM AP_Books_Item WHERE Bill_no LIKE 'CHKTEST%'")
         Db.Exec("DELETE FROM AP_Books WHERE Bill_no LIKE 'CHKTEST%'")
-        Db.Exec("DELETE FROM AP_Location_ForCheck WHERE Locat_ID > 5")
+        Db.Exec("DELETE FROM AP_Location_ForCheck WHERE Locat_nm = @p1", Clinic)
         Scope(0)
     End Sub
 
@@ -268,14 +269,14 @@ Public Class CheckTests
         Dialogs(Sub() f.Button3.PerformClick(),
                 Sub(p)
                     list = CType(p, Frm_Location_ForCheck)
-                    list.txtLocat_nm.Text = "ໂຮງໝໍເອກະຊົນ"
+                    list.txtLocat_nm.Text = Clinic
                     list.BtnAdd.PerformClick()
-                    Assert.Contains("6  ໂຮງໝໍເອກະຊົນ", list.LstPlace.Items.Cast(Of String)())
+                    Assert.Contains(list.LstPlace.Items.Cast(Of String)(), Function(i) i.EndsWith("  " & Clinic))
                     list.Close()
                 End Sub)
         Assert.NotNull(list)
         Run(Sub() f.BtnAddNew.PerformClick())
-        Assert.EndsWith("|ໂຮງໝໍເອກະຊົນ", Places(f))
+        Assert.EndsWith("|" & Clinic, Places(f))
         Run(Sub() f.Close())
     End Sub
 
