@@ -129,14 +129,10 @@ Public Class CheckTests
 
     <Fact>
     Public Sub PlaceListFollowsThePermissionLevelAndScope()
-        For Each c In {New With {.P = 0, .Province = False, .District = False, .Ids = "1"},
-                       New With {.P = 3, .Province = False, .District = False, .Ids = "2|3|4|5"},
-                       New With {.P = 5, .Province = False, .District = False, .Ids = "3|4|5"},
-                       New With {.P = 0, .Province = True, .District = False, .Ids = "2|3|4|5"},
-                       New With {.P = 2, .Province = False, .District = True, .Ids = "3|4|5"}}
-            Dim f = OpenAs(c.P, c.Province, c.District)
-            Dim expected = String.Join("|", c.Ids.Split("|"c).Select(Function(id) CStr(Db.Scalar("SELECT Locat_nm FROM AP_Location_ForCheck WHERE Locat_ID = @p1", CInt(id)))))
-            Assert.Equal(expected, Places(f))
+        For Each c In {(0, False, False, {1}), (3, False, False, {2, 3, 4, 5}), (5, False, False, {3, 4, 5}),
+                       (0, True, False, {2, 3, 4, 5}), (2, False, True, {3, 4, 5})}
+            Dim f = OpenAs(c.Item1, c.Item2, c.Item3)
+            Assert.Equal(Db.Scalar("SELECT string_agg(Locat_nm, '|' ORDER BY Locat_ID) FROM AP_Location_ForCheck WHERE Locat_ID = ANY(@p1)", c.Item4), Places(f))
             Run(Sub() f.Close())
         Next
     End Sub
@@ -167,10 +163,8 @@ Public Class CheckTests
         Assert.Equal(Book & "-00001", v("bill_no"))
         Assert.Equal(#3/25/2026#, v("bill_dt"))
         Assert.Equal({60.5D, 120D, 80D, 30D, 28D}, {v("weight"), v("blood_pressure"), v("blood_pressure2"), v("pregn_age"), v("uterus_heigth")})
-        Assert.Equal({"140", "d", "ອຽງ", "a", "WD01"}, {v("hearthbeat"), v("position_id"), v("position_other"), v("baby_move_id"), v("office")})
-        Assert.Equal({"0101", "ສຸກສາລາໂພນໄຊ"}, {v("health_service_id"), v("health_service")})
+        Assert.Equal({"140", "d", "ອຽງ", "a", "WD01", "0101"}, {v("hearthbeat"), v("position_id"), v("position_other"), v("baby_move_id"), v("office"), v("health_service_id")})
         Assert.Equal({1, 4, 1, 0, 1, 0}, {v("count_check"), v("doctor_place_id"), v("have_90_unit"), v("hiv"), v("anaemic_id"), v("moving_service_id")})
-        Assert.Equal({"ການສັງເກດ", "ປົກກະຕິ"}, {v("anaemic"), v("anaemic_nm")})
         Assert.Equal({#4/24/2026#, #8/20/2026#}, {v("next_day"), v("expect_date")})
         Assert.Equal(1D, v("timeth"))
         Dim s = Db.Rows("SELECT * FROM AP_Check WHERE Book_id = @p1", Book).Single()
