@@ -124,7 +124,7 @@ Public Class Frm_Mom_Check
                 "               AP_Books ON AP_Mom_Check_list.Book_id = AP_Books.Bill_no WHERE    AP_Mom_Check_list.Bill_no='" & SqlText(SaleID) & "' ", nrs)
         If nrs.RecordCount <> 0 Then
             txtBill_no.Text = nrs.Fields("Bill_no").Value.ToString
-            txt_dt.Text = nrs.Fields("Vaccin_Date").Value.ToString
+            txt_dt.Value = nrs.Fields("Vaccin_Date").Value
             txtBook_Id.Text = nrs.Fields("Book_id").Value.ToString
             txtBar_Code.Text = nrs.Fields("Bar_Code").Value.ToString
             txtName.Text = nrs.Fields("M_Name").Value.ToString

@@ -83,7 +83,7 @@ Public Class Frm_Mon_Treat
             Dim rs As New ADODB.Recordset
             MDConnection.LoadRs(" SELECT    * from AP_Mom_Treat  where   Book_id=N'" & SqlText(Book_id) & "' ", rs)
             If rs.RecordCount <> 0 Then
-                txt_dt.Text = rs.Fields("Bill_Dt").Value.ToString
+                txt_dt.Value = rs.Fields("Bill_Dt").Value
                 txtBook_Id.Text = rs.Fields("Book_id").Value.ToString
                 txtBar_Code.Text = rs.Fields("Bar_Code").Value.ToString
                 txtName.Text = rs.Fields("M_Name").Value.ToString
@@ -113,7 +113,7 @@ Public Class Frm_Mon_Treat
             txtBill_no.Text = rs.Fields("Bill_no").Value.ToString
 
 
-            txt_dt.Text = rs.Fields("Bill_Dt").Value.ToString
+            txt_dt.Value = rs.Fields("Bill_Dt").Value
             txtBook_Id.Text = rs.Fields("Book_id").Value.ToString
             txtBar_Code.Text = rs.Fields("Bar_Code").Value.ToString
             txtName.Text = rs.Fields("M_Name").Value.ToString
