@@ -141,7 +141,7 @@ Public Class Frm_Ject
             LoadRs(sqlString, rs)
             If .RecordCount = 0 Then Exit Sub
             txtBill_no.Text = .Fields("Bill_no").Value.ToString
-            txt_dt.Text = .Fields("Bill_Dt").Value.ToString
+            txt_dt.Value = .Fields("Bill_Dt").Value
             ' M_Nm holds whatever save_item wrote from txtCust_ID, so it goes back into the same
             ' box.
             txtCust_ID.Text = .Fields("M_Nm").Value.ToString
@@ -151,8 +151,8 @@ Public Class Frm_Ject
             txtVL_ID.Text = .Fields("VL_ID").Value.ToString
             txtVL_Nm.Text = .Fields("Vl_nm").Value.ToString
             txt_Mobile.Text = .Fields("Mobile").Value.ToString
-            txt_Place.Text = .Fields("Place").Value.ToString
             txt_Inject_By.Text = .Fields("Inject_By").Value.ToString
+            txt_Place.Text = .Fields("Place").Value.ToString
         End With
     End Sub
 

@@ -78,7 +78,7 @@ Public Class Frm_family_plane
             LoadRs(str, rs)
             If .RecordCount <> 0 Then
                 txtBill_no.Text = .Fields("Bill_no").Value.ToString
-                txt_dt.Text = .Fields("Vaccin_Date").Value.ToString
+                txt_dt.Value = .Fields("Vaccin_Date").Value
                 txtBook_Id.Text = .Fields("Book_id").Value.ToString
                 txtBar_Code.Text = .Fields("Bar_Code").Value.ToString
                 txtName.Text = .Fields("M_Name").Value.ToString
