@@ -473,11 +473,11 @@ Public Class Frm_Ject
         If rs.RecordCount > 0 Then
             txt_Place_ID.Text = Trim(CType(rs.Fields("Locat_ID").Value, String))
         End If
-        ' Index 2 shows the health-service list for the user's district. Index 3 shows the
-        ' free-text location box. Any other index hides both.
+        ' Index 2 shows the health-service list, narrowed by the Location_Dist_id fragment as in
+        ' the other forms. Index 3 shows the free-text location box. Any other index hides both.
         If txt_Place.SelectedIndex = 2 Then
             Cmb_Health.Items.Clear()
-            load_Cmb(" SELECT *  FROM AP_Health_Service  Where   Dist_ID =N'" & SqlText(Trim(AllUser.Location_Dist_id)) & "'  ORDER BY Heal_ID ", "Health_Name", Cmb_Health)
+            load_Cmb(" SELECT *  FROM AP_Health_Service  Where 1=1 " & AllUser.Location_Dist_id & " ORDER BY Heal_ID ", "Health_Name", Cmb_Health)
             If Cmb_Health.Items.Count > 0 Then
                 Cmb_Health.SelectedIndex = 0
             End If

@@ -653,11 +653,11 @@ Public Class Frm_baby_Chart
             txt_Place_ID.Text = Trim(rs.Fields("Locat_ID").Value)
         End If
         ' Index meanings follow the row order of AP_Location_ForCheck sorted by Locat_ID. Index 2
-        ' shows the district's health services from AllUser.Location_Dist_id, and index 3 shows a
+        ' shows the health services narrowed by the AllUser.Location_Dist_id fragment, and index 3 shows a
         ' free-text location box. Any other index hides both.
         If txt_Place.SelectedIndex = 2 Then
             Cmb_Health.Items.Clear()
-            Call load_Cmb(" SELECT *  FROM AP_Health_Service  Where   Dist_ID =N'" & Trim(AllUser.Location_Dist_id) & "'  ORDER BY Heal_ID ", "Health_Name", Cmb_Health)
+            Call load_Cmb(" SELECT *  FROM AP_Health_Service  Where 1=1 " & AllUser.Location_Dist_id & " ORDER BY Heal_ID ", "Health_Name", Cmb_Health)
             If Cmb_Health.Items.Count > 0 Then
                 Cmb_Health.SelectedIndex = 0
             End If
