@@ -23,6 +23,7 @@ Public Class CheckTests
         Db.Exec("DELETE FROM AP_Books WHERE Bill_no LIKE 'CHKTEST%'")
         Db.Exec("DELETE FROM AP_Location_ForCheck WHERE Locat_nm = @p1", Clinic)
         Scope(0)
+        Run(Sub() Application.OpenForms.OfType(Of Frm_Check)().ToList().ForEach(Sub(f) f.Close()))
     End Sub
 
     ' Types text into a box and presses Enter, as at the keyboard.
@@ -62,7 +63,6 @@ Public Class CheckTests
                 Assert.Equal(#8/20/2026#, f.txt_Birth_Date.Value.Date)
                 Assert.Equal(Book & "-00001", f.txtBill_no.Text)
                 Assert.Equal("1", f.txtcount.Text)
-                f.Close()
             End Sub)
     End Sub
 
@@ -74,7 +74,6 @@ Public Class CheckTests
                 Assert.Equal(Book, f.txtBook_Id.Text)
                 Assert.Equal(Mother, f.txtName.Text)
                 Assert.Equal(Book & "-00001", f.txtBill_no.Text)
-                f.Close()
             End Sub)
     End Sub
 
@@ -94,7 +93,6 @@ Public Class CheckTests
                 Assert.Equal(Book, f.txtBook_Id.Text)
                 Assert.Equal(Mother, f.txtName.Text)
                 Assert.Equal(Book & "-00001", f.txtBill_no.Text)
-                f.Close()
             End Sub)
     End Sub
 
@@ -107,7 +105,6 @@ Public Class CheckTests
                 Assert.Equal("H01", f.txtcenter_ID.Text)
                 f.Cmb_Center.SelectedIndex = 1
                 Assert.Equal("H02", f.txtcenter_ID.Text)
-                f.Close()
             End Sub)
         f = OpenAs(2)
         Run(Sub()
@@ -123,7 +120,6 @@ Public Class CheckTests
                 Assert.Equal("0101", f.txtHealth_ID.Text)
                 f.Cmb_Health.SelectedIndex = 1
                 Assert.Equal("0102", f.txtHealth_ID.Text)
-                f.Close()
             End Sub)
     End Sub
 
@@ -133,8 +129,7 @@ Public Class CheckTests
                        (0, True, False, {2, 3, 4, 5}), (2, False, True, {3, 4, 5})}
             Dim f = OpenAs(c.Item1, c.Item2, c.Item3)
             Assert.Equal(Db.Scalar("SELECT string_agg(Locat_nm, '|' ORDER BY Locat_ID) FROM AP_Location_ForCheck WHERE Locat_ID = ANY(@p1)", c.Item4), Places(f))
-            Run(Sub() f.Close())
-        Next
+            Next
     End Sub
 
     <Fact>
@@ -173,7 +168,6 @@ Public Class CheckTests
         Dim b = Db.Rows("SELECT * FROM AP_Books WHERE Bill_no = @p1", Book).Single()
         Assert.Equal({"1", #8/20/2026#, 0}, {b("vaccin_no"), b("vaccin_date"), b("vaccin_check")})
         Assert.Equal(#3/25/2026#, Db.Scalar("SELECT Vacin_Date FROM AP_Books_Item WHERE Bill_no = @p1 AND Vaccin_No = '1'", Book))
-        Run(Sub() f.Close())
     End Sub
 
     <Fact>
@@ -186,7 +180,6 @@ Public Class CheckTests
                                                               End Sub).ToArray())
         Assert.Equal(0L, Db.Scalar("SELECT COUNT(*) FROM AP_Check_list WHERE M_Name = @p1", Mother))
         Assert.Equal(0L, Db.Scalar("SELECT COUNT(*) FROM AP_Check WHERE M_Name = @p1", Mother))
-        Run(Sub() f.Close())
     End Sub
 
     <Fact>
@@ -228,7 +221,6 @@ Public Class CheckTests
                 Enter(f.txtBook_Id, Book)
                 Assert.Equal(Book & "-00010", f.txtBill_no.Text)
                 Assert.Equal("4", f.txtcount.Text)
-                f.Close()
             End Sub)
         ' A district login's book ids have 15 characters.
         Dim longBook = "CHKTEST00000002"
@@ -239,7 +231,6 @@ Public Class CheckTests
                 Enter(f.txtBook_Id, longBook)
                 Assert.Equal(longBook & "-00042", f.txtBill_no.Text)
                 Assert.Equal("2", f.txtcount.Text)
-                f.Close()
             End Sub)
     End Sub
 
@@ -248,7 +239,6 @@ Public Class CheckTests
         Dim f = Open(Of Frm_Check)("New", "Antenatal visit")
         Dim made = Run(Function()
                            f.Button4.PerformClick()
-                           f.Close()
                            Return f.txtBar_Code.Text
                        End Function)
         Assert.Matches("^\d{13}$", made)
@@ -271,7 +261,6 @@ Public Class CheckTests
         Assert.NotNull(list)
         Run(Sub() f.BtnAddNew.PerformClick())
         Assert.EndsWith("|" & Clinic, Places(f))
-        Run(Sub() f.Close())
     End Sub
 
     <Fact>
