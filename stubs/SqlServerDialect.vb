@@ -115,7 +115,18 @@ Namespace ADODB
             Return result
         End Function
 
+        ' N'..' is typed character in PostgreSQL, so it would not go into an integer column as SQL
+        ' Server's N'1' does; a plain '..' takes the type of where it goes.
+        Private Function WithoutUnicodePrefix(ByVal sql As String) As String
+            Dim parts = Segments(sql)
+            For i = 0 To parts.Count - 2 Step 2
+                parts(i) = Regex.Replace(parts(i), "(?<![\w.])N$", "", RegexOptions.IgnoreCase)
+            Next
+            Return String.Concat(parts)
+        End Function
+
         Private Function TranslateStatement(ByVal sql As String) As String
+            sql = WithoutUnicodePrefix(sql)
             Dim limit As String = Nothing
             Dim text = OutsideLiterals(sql,
                 Function(code)
