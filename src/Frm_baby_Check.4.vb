@@ -71,6 +71,7 @@ Partial Public Class Frm_baby_Check
                         CustID = (.Fields("M_Name").Value).ToString
                         txtBar_Code.Text = (.Fields("Bar_Code").Value).ToString
                         txtBaby_Barcode.Text = (.Fields("Bar_Code_Baby").Value).ToString
+                        txt_Baby_Name.Text = (.Fields("Baby_Name").Value).ToString
 
                         AutoNumber()
                     Else
@@ -161,7 +162,6 @@ Partial Public Class Frm_baby_Check
                         CustID = (.Fields("M_Name").Value).ToString
                         txtBar_Code.Text = (.Fields("Bar_Code").Value).ToString
                         txtBaby_Barcode.Text = (.Fields("Bar_Code_Baby").Value).ToString
-                        ' Only the barcode lookup fills the baby name.
                         txt_Baby_Name.Text = (.Fields("Baby_Name").Value).ToString
 
                         AutoNumber()

@@ -87,9 +87,7 @@ Public Class BabyCheckTests
                         Run(Sub() f.BtnAddNew.PerformClick())
                         how()
                         Run(Sub()
-                                Assert.Equal(One & ".01", f.txtbaby_id.Text)
-                                Assert.Equal("Mother One", f.txtName.Text)
-                                Assert.Equal(One & "-00001", f.txtBill_no.Text)
+                                Assert.Equal({One & ".01", "Baby One", "Mother One", One & "-00001"}, {f.txtbaby_id.Text, f.txt_Baby_Name.Text, f.txtName.Text, f.txtBill_no.Text})
                             End Sub)
                     End Sub
         found(Sub() Run(Sub() Enter(f.txtBar_Code, "8810000000017")))
