@@ -119,9 +119,9 @@ Partial Public Class Frm_baby_Check
                        " WHERE    AP_Baby_Check_list.Bill_no='" + Replace(SaleID, "'", "''") & "'  ", Rs)
             If .RecordCount <> 0 Then
                 txtBill_no.Text = .Fields("Bill_no").Value.ToString
-                DT_Birth.Text = Format(.Fields("Birth_Date").Value, "dd/MM/yyyy")
+                DT_Birth.Text = String.Format("{0:dd/MM/yyyy}", .Fields("Birth_Date").Value)
 
-                txt_dt.Text = Format(.Fields("Vaccin_Date").Value, "dd/MM/yyyy")
+                txt_dt.Text = String.Format("{0:dd/MM/yyyy}", .Fields("Vaccin_Date").Value)
                 txtBook_Id.Text = .Fields("Book_id").Value.ToString
                 txtbaby_id.Text = .Fields("Baby_ID").Value.ToString
                 txtBar_Code.Text = .Fields("Bar_Code").Value.ToString
