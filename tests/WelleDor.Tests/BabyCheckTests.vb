@@ -35,7 +35,7 @@ Public Class BabyCheckTests
         Db.Exec("DELETE FROM AP_Books WHERE Bill_no IN (@p1, @p2)", One, Twins)
     End Sub
 
-    ''' <summary>Types the text into the box and presses Enter (inside Run).</summary>
+    ' Types the text into the box and presses Enter (inside Run).
     Private Sub Enter(ByVal box As TextBox, ByVal text As String)
         box.Text = text
         GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, New Object() {New KeyEventArgs(Keys.Enter)})
@@ -50,12 +50,8 @@ Public Class BabyCheckTests
         Dim f = NewCheck()
         Run(Sub()
                 Enter(f.txtBook_Id, One)
-                Assert.Equal("Mother One", f.txtName.Text)
-                Assert.Equal("8810000000017", f.txtBar_Code.Text)
-                Assert.Equal(One & ".01", f.txtbaby_id.Text)
-                Assert.Equal("Baby One", f.txt_Baby_Name.Text)
-                Assert.Equal("8810000000024", f.txtBaby_Barcode.Text)
-                Assert.Equal(One & "-00001", f.txtBill_no.Text)
+                Assert.Equal({"Mother One", "8810000000017", One & ".01", "Baby One", "8810000000024", One & "-00001"},
+                             {f.txtName.Text, f.txtBar_Code.Text, f.txtbaby_id.Text, f.txt_Baby_Name.Text, f.txtBaby_Barcode.Text, f.txtBill_no.Text})
                 Assert.False(f.GroupBox1.Visible)
             End Sub)
     End Sub
