@@ -131,7 +131,28 @@ Namespace ADODB
                     Return code
                 End Function)
             If limit IsNot Nothing Then text = text.TrimEnd() & " LIMIT " & limit
+            text = UnqualifiedSetColumns(text)
+            text = UpdateFromJoin(text)
             Return text
+        End Function
+
+        ' "update t set t.col = ..., t.col2 = ..." : PostgreSQL wants the SET columns unqualified.
+        Private Function UnqualifiedSetColumns(ByVal sql As String) As String
+            Dim target = Regex.Match(sql, "^\s*update\s+(?:dbo\.)?(\w+)\s+set\s", RegexOptions.IgnoreCase)
+            If Not target.Success Then Return sql
+            Dim name = Regex.Escape(target.Groups(1).Value)
+            Return OutsideLiterals(sql, Function(code) Regex.Replace(code, "(\bset\s+|,\s*)(?:dbo\.)?" & name & "\.(?=\w+\s*=)", "$1", RegexOptions.IgnoreCase))
+        End Function
+
+        ' "update t set ... from a inner join t on cond where w" becomes
+        ' "update t set ... from a where cond and (w)": PostgreSQL names t only once.
+        Private Function UpdateFromJoin(ByVal sql As String) As String
+            Dim target = Regex.Match(sql, "^\s*update\s+(?:dbo\.)?(\w+)\s+set\s", RegexOptions.IgnoreCase)
+            If Not target.Success Then Return sql
+            Dim join = Regex.Match(sql, "\bfrom\s+([\w.]+)\s+inner\s+join\s+(?:dbo\.)?" & Regex.Escape(target.Groups(1).Value) & "\s+on\s+([^']+?)\s+where\s", RegexOptions.IgnoreCase)
+            If Not join.Success Then Return sql
+            Return sql.Substring(0, join.Index) & "from " & join.Groups(1).Value & " where " & join.Groups(2).Value &
+                " and (" & sql.Substring(join.Index + join.Length) & ")"
         End Function
 
     End Module
