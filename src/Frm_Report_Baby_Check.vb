@@ -49,7 +49,6 @@ Public Class Frm_Report_Baby_Check
         ' Checking the radio runs Chk_Dt_CheckedChanged, which enables the two date pickers.
         Chk_Dt.Checked = True
         Place = ""
-        Sql = ""
         txtFdate.Value = Today
         txtTdate.Value = Today
         DT_Month.Value = Today
@@ -115,7 +114,7 @@ Public Class Frm_Report_Baby_Check
                 txtName.Text = txtFdate.Value & " ຫາ " & txtTdate.Value
             ElseIf Chk_Month.Checked = True Then
                 txtName = RPName.ReportDefinition.ReportObjects("T1")
-                txtName.Text = "ປະຈຳເດືອນ " & DT_Month.Value.Month & "/" & DT_year.Value.Year
+                txtName.Text = "ປະຈຳເດືອນ " & DT_Month.Value.Month & "/" & DT_Month.Value.Year
             Else
                 txtName = RPName.ReportDefinition.ReportObjects("T1")
                 txtName.Text = "ປະຈຳປີ " & DT_year.Value.Year
@@ -141,7 +140,7 @@ Public Class Frm_Report_Baby_Check
                 txtName.Text = txtFdate.Value & " ຫາ " & txtTdate.Value
             ElseIf Chk_Month.Checked = True Then
                 txtName = RPName.ReportDefinition.ReportObjects("T1")
-                txtName.Text = "ປະຈຳເດືອນ " & DT_Month.Value.Month & "/" & DT_year.Value.Year
+                txtName.Text = "ປະຈຳເດືອນ " & DT_Month.Value.Month & "/" & DT_Month.Value.Year
             Else
                 txtName = RPName.ReportDefinition.ReportObjects("T1")
                 txtName.Text = "ປະຈຳປີ " & DT_year.Value.Year

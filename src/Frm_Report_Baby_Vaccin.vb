@@ -208,7 +208,7 @@ Public Class Frm_Report_Baby_Vaccin
                         txtBody2.Text = "" & txtFdate.Value & " ຫາ " & txtTdate.Value & ""
                     ElseIf Chk_Month.Checked = True Then
                         Dim txtBody2 As TextObject = rptDoc.ReportDefinition.ReportObjects.Item("T1")
-                        txtBody2.Text = "ປະຈຳເດືອນ " & DT_Month.Value.Month & "/" & DT_year.Value.Year
+                        txtBody2.Text = "ປະຈຳເດືອນ " & DT_Month.Value.Month & "/" & DT_Month.Value.Year
                     Else
                         Dim txtBody2 As TextObject = rptDoc.ReportDefinition.ReportObjects.Item("T1")
                         txtBody2.Text = "ປະຈຳປີ " & DT_year.Value.Year
@@ -230,7 +230,7 @@ Public Class Frm_Report_Baby_Vaccin
                         txtBody2.Text = "" & txtFdate.Value & " ຫາ " & txtTdate.Value & ""
                     ElseIf Chk_Month.Checked = True Then
                         Dim txtBody2 As TextObject = rptDoc.ReportDefinition.ReportObjects.Item("T1")
-                        txtBody2.Text = "ປະຈຳເດືອນ " & DT_Month.Value.Month & "/" & DT_year.Value.Year
+                        txtBody2.Text = "ປະຈຳເດືອນ " & DT_Month.Value.Month & "/" & DT_Month.Value.Year
                     Else
                         Dim txtBody2 As TextObject = rptDoc.ReportDefinition.ReportObjects.Item("T1")
                         txtBody2.Text = "ປະຈຳປີ " & DT_year.Value.Year
@@ -265,7 +265,7 @@ Public Class Frm_Report_Baby_Vaccin
                     txtBody2.Text = "" & txtFdate.Value & " ຫາ " & txtTdate.Value & ""
                 ElseIf Chk_Month.Checked = True Then
                     Dim txtBody2 As TextObject = rptDoc.ReportDefinition.ReportObjects.Item("T1")
-                    txtBody2.Text = "ປະຈຳເດືອນ " & DT_Month.Value.Month & "/" & DT_year.Value.Year
+                    txtBody2.Text = "ປະຈຳເດືອນ " & DT_Month.Value.Month & "/" & DT_Month.Value.Year
                 Else
                     Dim txtBody2 As TextObject = rptDoc.ReportDefinition.ReportObjects.Item("T1")
                     txtBody2.Text = "ປະຈຳປີ " & DT_year.Value.Year
@@ -302,7 +302,7 @@ Public Class Frm_Report_Baby_Vaccin
                     txtBody2.Text = "" & txtFdate.Value & " ຫາ " & txtTdate.Value & ""
                 ElseIf Chk_Month.Checked = True Then
                     Dim txtBody2 As TextObject = rptDoc.ReportDefinition.ReportObjects.Item("T1")
-                    txtBody2.Text = "ປະຈຳເດືອນ " & DT_Month.Value.Month & "/" & DT_year.Value.Year
+                    txtBody2.Text = "ປະຈຳເດືອນ " & DT_Month.Value.Month & "/" & DT_Month.Value.Year
                 Else
                     Dim txtBody2 As TextObject = rptDoc.ReportDefinition.ReportObjects.Item("T1")
                     txtBody2.Text = "ປະຈຳປີ " & DT_year.Value.Year
