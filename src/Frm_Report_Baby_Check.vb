@@ -453,8 +453,8 @@ Public Class Frm_Report_Baby_Check
 
     Private Sub Chk_HPro_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Chk_HPro.CheckedChanged
         If Chk_HPro.Checked = True Then
-            TxtPV_NM.Items.Add("ທັງໝົດ")
             TxtPV_NM.Items.Clear()
+            TxtPV_NM.Items.Add("ທັງໝົດ")
             Functions.load_Cmb(" SELECT PV_nm FROM AP_Province ORDER BY PV_ID ", "PV_nm", TxtPV_NM)
             If TxtPV_NM.Items.Count > 0 Then
                 TxtPV_NM.SelectedIndex = 0

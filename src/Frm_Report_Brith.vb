@@ -181,7 +181,7 @@ Public Class Frm_Report_Brith
                     Place = " and AP_Brith_Data_List.Health_Service_id='" & SqlStr(TxtPV_ID.Text) & "' and AP_Brith_Data_List.office='" & SqlStr(txtHcenter_Sym.Text) & "'"
                     Place2 = " and AP_Brith_Data.Health_Service_id='" & SqlStr(TxtPV_ID.Text) & "' and AP_Brith_Data.office='" & SqlStr(txtHcenter_Sym.Text) & "'"
                 End If
-                ' The second province entry replaces the filter above with a match on the first
+                ' The first province entry (index 1) replaces the filter above with a match on the first
                 ' two characters of Brith_no.
                 If TxtPV_NM.SelectedIndex = 1 Then
                     Place = "  and substring(AP_Brith_Data_List.Brith_no,1,2)='01' "
@@ -798,10 +798,8 @@ Public Class Frm_Report_Brith
 
     Private Sub Chk_HPro_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Chk_HPro.CheckedChanged
         If Chk_HPro.Checked = True Then
-            ' Clear runs after Add, so the list holds only AP_Province names in PV_ID order. Index
-            ' 0 is then the first province and still maps to Place_id 2.
-            TxtPV_NM.Items.Add("ທັງໝົດ")
             TxtPV_NM.Items.Clear()
+            TxtPV_NM.Items.Add("ທັງໝົດ")
             load_Cmb(" SELECT PV_nm FROM AP_Province ORDER BY PV_ID ", "PV_nm", TxtPV_NM)
             If TxtPV_NM.Items.Count > 0 Then
                 TxtPV_NM.SelectedIndex = 0

@@ -100,6 +100,41 @@ Public Class ReportBabyTests
         Assert.Equal({"RB-T01-C1", "RB-T01-C3"}, Column(r, "Bill_no"))
     End Sub
 
+    <Fact>
+    Public Sub BabyCheckLevelAndPlaceChoicesNarrowTheChecks()
+        For Each c In {({"RB-T01-C1", "3", "0101"}), ({"RB-T01-C5", "4", "0102"}), ({"RB-T01-C6", "1", "H01"})}
+            Db.Exec("INSERT INTO AP_Baby_Check_list (Bill_no, Book_id, Vaccin_Date, Place_id, Health_Service_id, office) VALUES (@p1, @p2, '2013-10-09', CAST(@p3 AS integer), @p4, 'WD01')", c(0), Book, c(1), c(2))
+        Next
+        Dim f = Open(Of Frm_Report_Baby_Check)("Reports", "Baby checks")
+        Dim rows = Function() As String()
+                       Dim r = Preview(f.Button3)
+                       Return If(r Is Nothing, {}, Column(r, "Bill_no").ToArray())
+                   End Function
+        Run(Sub()
+                f.txtFdate.Value = #10/1/2013#
+                f.txtTdate.Value = #10/31/2013#
+                f.Chk_Place.Checked = True
+                f.txt_Place.SelectedIndex = 1
+            End Sub)
+        Assert.Equal({"RB-T01-C5"}, rows())                ' mobile service: levels above 3
+        Run(Sub()
+                f.txt_Place.SelectedIndex = 2
+                f.RadioButton4.Checked = True
+            End Sub)
+        Assert.Equal({"RB-T01-C1", "RB-T01-C6"}, rows())   ' all hospital levels
+        Run(Sub() f.chk_Center.Checked = True)
+        Assert.Equal({"RB-T01-C6"}, rows())
+        Run(Sub()
+                f.RadioButton3.Checked = True
+                f.Chk_HPro.Checked = True
+                Assert.Equal("ທັງໝົດ", f.TxtPV_NM.Items(0))
+                f.TxtPV_NM.SelectedItem = "ນະຄອນຫຼວງວຽງຈັນ"
+                f.Chk_HDist.Checked = True
+                f.Cmb_HDist.SelectedItem = "ສີໂຄດຕະບອງ"
+            End Sub)
+        Assert.Equal({"RB-T01-C5"}, rows())                ' health id of the district 0102
+    End Sub
+
     ' Vaccinations of October 2013 at the login's facility (0101/WD01) unless told otherwise.
     Private Shared Sub AddVaccination(ByVal vaccine As String, ByVal born As String, ByVal given As String, ByVal level As Integer,
                                       Optional ByVal health As String = "0101", Optional ByVal moving As String = "0")
@@ -135,9 +170,15 @@ Public Class ReportBabyTests
             End Sub)
         r = Preview(f.Button3)
         Assert.Equal({"ວັກຊີນ ສາມ"}, Column(r, "Name_Lao"))
-        ' Central hospitals (level 1) of every office.
         Run(Sub()
                 f.Chk_Vaccin.Checked = False
+                f.Chk_Time.Checked = True
+                f.Cmb_Time.SelectedIndex = 2
+            End Sub)
+        Assert.Null(Preview(f.Button3))                    ' no child of 12-23 months
+        Run(Sub() f.Chk_Time.Checked = False)
+        ' Central hospitals (level 1) of every office.
+        Run(Sub()
                 f.Chk_Place.Checked = True
                 f.txt_Place.SelectedIndex = 2
                 f.chk_Center.Checked = True
@@ -198,18 +239,19 @@ Public Class ReportBabyTests
     End Sub
 
     ' A birth (AP_Brith_Data) with its one baby (AP_Brith_Data_list) at the login's facility.
-    Private Shared Sub AddBirth(ByVal no As String, ByVal day As String, ByVal type As Integer, ByVal level As Integer, Optional ByVal died As String = "")
+    Private Shared Sub AddBirth(ByVal no As String, ByVal day As String, ByVal type As Integer, ByVal level As Integer,
+                                Optional ByVal health As String = "0101", Optional ByVal died As String = "")
         Db.Exec("INSERT INTO AP_Brith_Data (Brith_no, Book_id, B_Date, Birth_Type_id, Place_ID, Place, Health_Service_id, Health_Service, office) " &
-                "VALUES (@p1, @p2, CAST(@p3 AS date), @p4, @p5, 'ໂຮງໝໍເມືອງ', '0101', 'ໂຮງໝໍເມືອງຈັນທະບູລີ', 'WD01')", no, Book, day, type, level)
+                "VALUES (@p1, @p2, CAST(@p3 AS date), @p4, @p5, 'ໂຮງໝໍ', @p6, 'ໂຮງໝໍ ' || @p6, 'WD01')", no, Book, day, type, level, health)
         Db.Exec("INSERT INTO AP_Brith_Data_list (Baby_ID, Brith_no, Book_id, B_Date, Birth_Type_id, Place_id, Health_Service_id, office, Baby_death_id) " &
-                "VALUES (@p1, @p1, @p2, CAST(@p3 AS date), @p4, @p5, '0101', 'WD01', @p6)", no, Book, day, type, level, died)
+                "VALUES (@p1, @p1, @p2, CAST(@p3 AS date), @p4, @p5, @p6, 'WD01', @p7)", no, Book, day, type, level, health, died)
     End Sub
 
     <Fact>
     Public Sub BirthDetailedReportByDateAndByBookReadsAsDeathReportForDeadBabies()
         AddBirth("RB-B1", "2013-10-03", 1, 3)
-        AddBirth("RB-B2", "2013-10-05", 2, 3, "a")
-        AddBirth("RB-B3", "2013-11-05", 1, 3, "a")
+        AddBirth("RB-B2", "2013-10-05", 2, 3, died:="a")
+        AddBirth("RB-B3", "2013-11-05", 1, 3, died:="a")
         Dim f = Open(Of Frm_Report_Brith)("Reports", "Births")
         Run(Sub()
                 f.txtFdate.Value = #10/1/2013#
@@ -261,6 +303,26 @@ Public Class ReportBabyTests
         Assert.Equal({"Data empty"}, shown)
         Run(Sub() f.RadioButton2.Checked = True)
         Assert.Equal("4 1 1 0 125000 0", row(Preview(f.Button3)))
+    End Sub
+
+    <Fact>
+    Public Sub BirthReportsOfAChosenCentralHospital()
+        AddBirth("RB-B1", "2013-10-03", 1, 3)
+        AddBirth("RB-B5", "2013-10-04", 1, 1, "H01")
+        Dim f = Open(Of Frm_Report_Brith)("Reports", "Births")
+        Run(Sub()
+                f.txtFdate.Value = #10/1/2013#
+                f.txtTdate.Value = #10/31/2013#
+                f.chk_Center.Checked = True
+                f.cmb_Hcenter.SelectedItem = "ໂຮງໝໍມະໂຫສົດ"
+            End Sub)
+        Dim r = Preview(f.Button3)
+        Assert.Equal("ໂຮງໝໍມະໂຫສົດ", Text(r, "Text13"))
+        Assert.Equal({"RB-B5"}, Column(r, "Brith_no"))
+        Run(Sub() f.RadioButton2.Checked = True)
+        r = Preview(f.Button3)
+        Assert.Equal({"H01"}, Column(r, "Health_Service_id"))
+        Assert.Equal({"1"}, Column(r, "QTY_Brith_ALL"))
     End Sub
 
     <Fact>
