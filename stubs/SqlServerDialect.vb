@@ -128,6 +128,8 @@ Namespace ADODB
                     code = Regex.Replace(code, "\bdatediff\s*\(\s*(day|month|year)\s*,", "dbo.datediff('$1',", RegexOptions.IgnoreCase)
                     code = Regex.Replace(code, "\b(year|month)\s*\(", "dbo.$1(", RegexOptions.IgnoreCase)
                     code = Regex.Replace(code, "\blike\b", "ILIKE", RegexOptions.IgnoreCase)
+                    ' N'..' is of type character in PostgreSQL, which doesn't compare with a date; a plain literal does.
+                    code = Regex.Replace(code, "(?<![\w.])N$", "")
                     Return code
                 End Function)
             If limit IsNot Nothing Then text = text.TrimEnd() & " LIMIT " & limit
