@@ -170,8 +170,17 @@ Public Class ReportBabyTests
             End Sub)
         r = Preview(f.Button3)
         Assert.Equal({"ວັກຊີນ ສາມ"}, Column(r, "Name_Lao"))
+        ' The next appointment day.
+        Db.Exec("UPDATE AP_Baby_Vaccin SET Next_Day = '2013-11-09' WHERE Vaccin_Date = '2013-10-09'")
         Run(Sub()
                 f.Chk_Vaccin.Checked = False
+                f.chk_next_day.Checked = True
+                f.txt_Next_Day.Value = #11/9/2013#
+            End Sub)
+        r = Preview(f.Button3)
+        Assert.Equal({"ວັກຊີນ ໜຶ່ງ"}, Column(r, "Name_Lao"))
+        Run(Sub()
+                f.chk_next_day.Checked = False
                 f.Chk_Time.Checked = True
                 f.Cmb_Time.SelectedIndex = 2
             End Sub)
