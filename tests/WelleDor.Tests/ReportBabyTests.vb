@@ -227,6 +227,14 @@ Public Class ReportBabyTests
         AddVaccination("02.01", "2013-01-15", "2013-10-12", 3, moving:="1")
         AddVaccination("02.01", "2013-01-15", "2013-10-12", 3)
         AddVaccination("01", "2013-01-15", "2013-09-30", 3)
+        ' Offered to Mpermiss_ID 0 only.
+        Run(Sub() AllUser.Mpermiss_ID = 2)
+        Try
+            Dim other = OpenVaccinReport()
+            Assert.False(Run(Function() other.RadioButton5.Visible))
+        Finally
+            Run(Sub() AllUser.Mpermiss_ID = 0)
+        End Try
         Dim f = OpenVaccinReport()
         Assert.True(Run(Function() f.RadioButton5.Visible))
         Run(Sub() f.RadioButton5.Checked = True)
