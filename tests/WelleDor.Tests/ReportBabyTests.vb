@@ -6,18 +6,15 @@ Public Class ReportBabyTests
     Implements IDisposable
 
     Private Const Book = "RB-T01"
-    Private Const Other = "RB-T02"
 
     Public Sub New()
         Dispose()
-        For Each b In {Book, Other}
-            Db.Exec("INSERT INTO AP_Books (Bill_no, Book_id, office, Cust_nm, Vl_Id, Dt_ID, PV_id, Birth_Date) VALUES (@p1, 'WD01', 'WD01', 'ແມ່ ' || @p1, '010101', '0101', '01', '2013-10-01')", b)
-        Next
+        Db.Exec("INSERT INTO AP_Books (Bill_no, Book_id, office, Cust_nm, Vl_Id, Dt_ID, PV_id, Birth_Date) VALUES (@p1, 'WD01', 'WD01', 'ແມ່ ' || @p1, '010101', '0101', '01', '2013-10-01')", Book)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Run(Sub()
-                For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Name.StartsWith("Frm_Report") OrElse TypeOf x Is FrmPreview).ToList()
+                For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name.StartsWith("Frm_Report") OrElse TypeOf x Is FrmPreview).ToList()
                     f.Close()
                 Next
             End Sub)
