@@ -35,13 +35,13 @@ CREATE TABLE AP_Books (
   Baby_Name varchar(100) NOT NULL DEFAULT '',
   Birth_Date date,
   Expect_Date date NOT NULL DEFAULT CURRENT_DATE,
-  Vaccin_No varchar(5) NOT NULL DEFAULT '0',
+  Vaccin_No integer NOT NULL DEFAULT 0,
   Vaccin_Date date,
   Vaccin_Check integer NOT NULL DEFAULT 0
 );
 
 -- The tetanus doses written on a book.
-CREATE TABLE AP_Books_Item (Bill_no varchar(30) NOT NULL, Vaccin_No varchar(5) NOT NULL, Vacin_Date date);
+CREATE TABLE AP_Books_Item (Bill_no varchar(30) NOT NULL, Vaccin_No integer NOT NULL, Vacin_Date date);
 
 -- A birth (AP_Brith_Data) and its babies (AP_Brith_Data_list, one row a baby).
 CREATE TABLE AP_Brith_Data (
