@@ -1,0 +1,88 @@
+Imports CrystalDecisions.CrystalReports.Engine
+Imports WelleDor
+
+''' <summary>The antenatal visit report (Frm_Report_MomCheck) and the tetanus report (Frm_Report_Mom_Vaccin).</summary>
+Public Class ReportMomTests
+    Implements IDisposable
+
+    Public Sub New()
+        Cleanup()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Cleanup()
+        Run(Sub()
+                For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) TypeOf x Is FrmPreview OrElse TypeOf x Is Frm_Report_MomCheck OrElse TypeOf x Is Frm_Report_Mom_Vaccin).ToList()
+                    f.Close()
+                Next
+            End Sub)
+    End Sub
+
+    Private Shared Sub Cleanup()
+        Db.Exec("DELETE FROM AP_Check_list WHERE Bill_no LIKE 'RM-%'")
+        Db.Exec("DELETE FROM AP_Check WHERE Bill_no LIKE 'RM-%'")
+        Db.Exec("DELETE FROM AP_Books_Item WHERE Bill_no LIKE 'RM-%'")
+        Db.Exec("DELETE FROM AP_Books WHERE Bill_no LIKE 'RM-%'")
+    End Sub
+
+    ''' <summary>A mother's book in the login's village, district and province.</summary>
+    Private Shared Sub Book(ByVal no As String, Optional ByVal place As String = "0101", Optional ByVal doses As Integer = 0, Optional ByVal tt2 As Integer = 0)
+        Db.Exec("INSERT INTO AP_Books (Bill_no, Book_id, office, Cust_nm, Vl_Id, Dt_ID, PV_id, Place_id, Vaccin_No, Vaccin_Check) VALUES (@p1, 'WD01', 'WD01', @p2, '010101', '0101', '01', @p3, @p4, @p5)",
+                no, "Mother " & no, place, doses, tt2)
+    End Sub
+
+    ''' <summary>A visit (AP_Check_list) at a place: its level (Doctor_Place_id) and id.</summary>
+    Private Shared Sub Visit(ByVal no As String, ByVal book As String, ByVal day As Date, ByVal count As Integer, Optional ByVal level As Integer = 1, Optional ByVal place As String = "0101", Optional ByVal moving As Integer = 0)
+        Db.Exec("INSERT INTO AP_Check_list (Bill_no, Bill_Dt, Book_id, Count_Check, Doctor_Place_id, Health_Service_id, Office, Moving_Service_id, Moving_Service, Have_90_Unit) VALUES (@p1, @p2, @p3, @p4, @p5, @p6, 'WD01', @p7, @p8, 1)",
+                no, day, book, count, level, place, moving, If(moving = 1, "ບ້ານ", CObj(DBNull.Value)))
+    End Sub
+
+    ''' <summary>A pregnancy's last visit (AP_Check).</summary>
+    Private Shared Sub LastVisit(ByVal book As String, ByVal day As Date, ByVal count As Integer, Optional ByVal level As Integer = 1, Optional ByVal place As String = "0101")
+        Db.Exec("INSERT INTO AP_Check (Bill_no, Bill_Dt, Book_id, Count_Check, Doctor_Place_id, Health_Service_id, Office, Have_90_Unit) VALUES (@p1, @p2, @p1, @p3, @p4, @p5, 'WD01', 1)",
+                book, day, count, level, place)
+    End Sub
+
+    ''' <summary>Clicks Preview; hands back the report the preview shows, or Nothing and the messages.</summary>
+    Private Shared Function Preview(ByVal button As Button, Optional ByVal shown As List(Of String) = Nothing) As ReportDocument
+        Dim before = Run(Function() Application.OpenForms.OfType(Of FrmPreview)().Count())
+        Dim texts = Messages(Sub() button.PerformClick())
+        If shown IsNot Nothing Then shown.AddRange(texts)
+        Return Run(Function()
+                       Dim previews = Application.OpenForms.OfType(Of FrmPreview)().ToList()
+                       If previews.Count = before Then Return Nothing
+                       Return CType(previews.Last().ReportViewer.ReportSource, ReportDocument)
+                   End Function)
+    End Function
+
+    Private Shared Function Column(ByVal rpt As ReportDocument, ByVal name As String) As List(Of String)
+        Return rpt.DataSource.Rows.Cast(Of DataRow)().Select(Function(r) r(name).ToString()).Where(Function(v) v.StartsWith("RM-")).OrderBy(Function(v) v).ToList()
+    End Function
+
+    Private Shared Function Text(ByVal rpt As ReportDocument, ByVal name As String) As String
+        Return CType(rpt.ReportDefinition.ReportObjects(name), TextObject).Text
+    End Function
+
+    <Fact>
+    Public Sub DetailedVisitsByDateAndByBookListThePeriodsVisitsOfTheLoginPlace()
+        Book("RM-B1")
+        Visit("RM-V1", "RM-B1", #10/5/2013#, 1)
+        Visit("RM-V2", "RM-B1", #10/20/2013#, 2)
+        Visit("RM-V3", "RM-B1", #11/2/2013#, 3)
+        Visit("RM-V4", "RM-B1", #10/6/2013#, 1, place:="0102")
+        Dim f = Open(Of Frm_Report_MomCheck)("Reports", "Antenatal")
+        Run(Sub()
+                f.txtFdate.Value = #10/1/2013#
+                f.txtTdate.Value = #10/31/2013#
+            End Sub)
+        Dim byDate = Preview(f.Button3)
+        Assert.IsType(Of Report_MomCheck_by_date)(byDate)
+        Assert.Equal({"RM-V1", "RM-V2"}, Column(byDate, "bill_no"))
+        Assert.Equal("ໂຮງໝໍເມືອງຈັນທະບູລີ", Text(byDate, "Text13"))
+        Assert.Contains(" ຫາ ", Text(byDate, "T1"))
+        Run(Sub() f.Cmb_group.SelectedIndex = 1)
+        Dim byBook = Preview(f.Button3)
+        Assert.IsType(Of Report_MomCheck)(byBook)
+        Assert.Equal({"RM-V1", "RM-V2"}, Column(byBook, "bill_no"))
+    End Sub
+End Class
