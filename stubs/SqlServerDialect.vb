@@ -131,7 +131,15 @@ Namespace ADODB
                     Return code
                 End Function)
             If limit IsNot Nothing Then text = text.TrimEnd() & " LIMIT " & limit
+            text = UnqualifiedSet(text)
             Return text
+        End Function
+
+        ' UPDATE t SET t.col = ..., t.col2 = ...: PostgreSQL wants the SET columns unqualified.
+        Private Function UnqualifiedSet(ByVal sql As String) As String
+            Dim target = Regex.Match(sql, "^\s*update\s+(?:dbo\.)?(\w+)\s+set\s", RegexOptions.IgnoreCase)
+            If Not target.Success Then Return sql
+            Return OutsideLiterals(sql, Function(code) Regex.Replace(code, "(\bset\s+|,\s*)(?:dbo\.)?" & target.Groups(1).Value & "\.(\w+)\s*=", "$1$2=", RegexOptions.IgnoreCase))
         End Function
 
     End Module
