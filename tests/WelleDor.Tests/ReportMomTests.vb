@@ -85,4 +85,29 @@ Public Class ReportMomTests
         Assert.IsType(Of Report_MomCheck)(byBook)
         Assert.Equal({"RM-V1", "RM-V2"}, Column(byBook, "bill_no"))
     End Sub
+
+    <Fact>
+    Public Sub SummaryCountsTheVisitsByNumberAndTheWomenAtFacilitiesAndInVillages()
+        Book("RM-B1", tt2:=1)
+        Book("RM-B2")
+        Visit("RM-V1", "RM-B1", #10/5/2013#, 4)
+        Visit("RM-V2", "RM-B2", #10/6/2013#, 2)
+        Visit("RM-V3", "RM-B2", #11/6/2013#, 3)
+        LastVisit("RM-B1", #10/5/2013#, 4)
+        LastVisit("RM-B3", #10/7/2013#, 2, level:=5)
+        Dim f = Open(Of Frm_Report_MomCheck)("Reports", "Antenatal")
+        Run(Sub()
+                f.RadioButton2.Checked = True
+                f.Chk_Month.Checked = True
+                f.DT_Month.Value = #10/1/2013#
+            End Sub)
+        Dim rpt = Preview(f.Button3)
+        Assert.IsType(Of Report_MomCheck_sum)(rpt)
+        Dim row = rpt.DataSource.Rows(0)
+        Assert.Equal({1, 0, 1, 0}, {"chk2", "chk3", "chk4", "chk5"}.Select(Function(c) CInt(row(c))))
+        Assert.Equal(1, CInt(row("tt2")))
+        Assert.Equal(1, CInt(row("have90unit")))
+        Assert.Equal(1, CInt(row("chk2_vill")))
+        Assert.Equal(0, CInt(row("chk4_vill")))
+    End Sub
 End Class
