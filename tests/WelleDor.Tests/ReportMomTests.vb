@@ -110,4 +110,59 @@ Public Class ReportMomTests
         Assert.Equal(1, CInt(row("chk2_vill")))
         Assert.Equal(0, CInt(row("chk4_vill")))
     End Sub
+
+    ''' <summary>Visits of 2013 at the central hospitals H01 (three, one by the mobile service) and H02 (one).</summary>
+    Private Shared Function CentralVisits() As Frm_Report_MomCheck
+        Book("RM-B1")
+        Book("RM-B2")
+        Visit("RM-V1", "RM-B1", #10/5/2013#, 4, place:="H01")
+        Visit("RM-V2", "RM-B2", #10/6/2013#, 1, place:="H01")
+        Visit("RM-V3", "RM-B2", #10/7/2013#, 2, place:="H01", moving:=1)
+        Visit("RM-V4", "RM-B2", #10/8/2013#, 3, place:="H02")
+        LastVisit("RM-B1", #10/5/2013#, 4, place:="H01")
+        LastVisit("RM-B2", #10/8/2013#, 3, place:="H02")
+        Dim f = Open(Of Frm_Report_MomCheck)("Reports", "Antenatal")
+        Run(Sub()
+                f.Chk_year.Checked = True
+                f.DT_year.Value = #1/1/2013#
+                f.Chk_Place.Checked = True
+                f.txt_Place.SelectedIndex = 2
+                f.chk_Center.Checked = True
+            End Sub)
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub MoneyReportCountsTheChecksAndFeesOfTheChosenHospitalByServiceKind()
+        Dim f = CentralVisits()
+        Run(Sub()
+                f.cmb_Hcenter.SelectedIndex = 1
+                f.RadioButton5.Checked = True
+            End Sub)
+        Dim rpt = Preview(f.Button3)
+        Assert.IsType(Of Report_MomCheck_Money)(rpt)
+        Assert.Equal(2, rpt.DataSource.Rows.Count)
+        Dim rows = Db.Rows("SELECT * FROM RPT_Momcheck ORDER BY Moving_Service_id")
+        Assert.All(rows, Sub(r)
+                             Assert.Equal("H01", r("health_service_id"))
+                             Assert.Equal("ໂຮງໝໍມະໂຫສົດ", r("health_service"))
+                             Assert.Equal(3, r("qty_check"))
+                             Assert.Equal(1, r("qty_mom"))
+                             Assert.Equal(30000D, r("money_mom"))
+                             Assert.Equal("admin", r("lst_usr"))
+                         End Sub)
+        Assert.Equal({10000D, 5000D}, rows.Select(Function(r) CDec(r("money_check"))))
+    End Sub
+
+    <Fact>
+    Public Sub WomenWithFourOrMoreChecksShowOnlyThePlacesThatHaveThem()
+        Dim f = CentralVisits()
+        Run(Sub() f.RadioButton6.Checked = True)
+        Dim rpt = Preview(f.Button3)
+        Assert.IsType(Of Report_Mom_Money)(rpt)
+        Dim shown = rpt.DataSource.Rows.Cast(Of DataRow)()
+        Assert.Equal({"H01", "H01"}, shown.Select(Function(r) r("health_service_id").ToString()))
+        Assert.Equal({1, 1}, shown.Select(Function(r) CInt(r("qty_mom"))))
+        Assert.Equal(1L, Db.Scalar("SELECT count(*) FROM RPT_Momcheck WHERE Health_Service_id = 'H02' AND QTY_Mom = 0"))
+    End Sub
 End Class
