@@ -42,12 +42,12 @@ Public Class Frm_Report_MomCheck
         ' Ticking RadioButton1 fires its handler, which sets Place from the login mode. The checks
         ' below then do the same again.
         RadioButton1.Checked = True
+        DT_Month.Value = Today
+        DT_year.Value = Today
         ' These run after Chk_Dt is ticked. Their ValueChanged handlers rebuild Sql and DT from
         ' both pickers, so the form opens filtered to a today-to-today range.
         txtFdate.Value = Today
         txtTdate.Value = Today
-        DT_Month.Value = Today
-        DT_year.Value = Today
         ' Setting the picker fires txt_Next_Day_ValueChanged, which writes a Next_Day filter. The
         ' reset on the next line has to stay after it, or the form opens with a next-visit filter
         ' already on.
