@@ -35,3 +35,6 @@ CREATE TABLE RPT_MomVacin_List (
   TT1 date, TT2 date, TT3 date, TT4 date, TT5 date,
   Remark varchar(200)
 );
+
+-- The province's office code, which the report's province filter reads.
+ALTER TABLE AP_Province ADD COLUMN IF NOT EXISTS Prov_Sym varchar(20) NOT NULL DEFAULT '';

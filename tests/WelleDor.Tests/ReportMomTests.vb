@@ -165,4 +165,105 @@ Public Class ReportMomTests
         Assert.Equal({1, 1}, shown.Select(Function(r) CInt(r("qty_mom"))))
         Assert.Equal(1L, Db.Scalar("SELECT count(*) FROM RPT_Momcheck WHERE Health_Service_id = 'H02' AND QTY_Mom = 0"))
     End Sub
+
+    ''' <summary>Books of the login place with no dose, with TT1 and TT2, and one of another place.</summary>
+    Private Shared Function TetanusBooks() As Frm_Report_Mom_Vaccin
+        Book("RM-B1")
+        Book("RM-B2", doses:=2)
+        Book("RM-B3", place:="H01", doses:=2)
+        Db.Exec("INSERT INTO AP_Books_Item VALUES ('RM-B2', 1, '2013-01-10'), ('RM-B2', 2, '2013-02-10'), ('RM-B3', 1, '2013-03-10'), ('RM-B3', 2, '2013-04-10')")
+        Return Open(Of Frm_Report_Mom_Vaccin)("Reports", "Tetanus")
+    End Function
+
+    <Fact>
+    Public Sub TetanusReportListsTheBooksOfTheChosenDoseCountWithTheirDoseDates()
+        Dim f = TetanusBooks()
+        Dim all = Preview(f.Button3)
+        Assert.IsType(Of Report_Mom_Vaccin)(all)
+        Assert.Equal({"RM-B1", "RM-B2"}, Column(all, "book_id"))
+        Dim b2 = all.DataSource.Select("book_id = 'RM-B2'")(0)
+        Assert.Equal({#1/10/2013#, #2/10/2013#}, {b2("tt1"), b2("tt2")})
+        Assert.Equal(DBNull.Value, b2("tt3"))
+        Run(Sub()
+                f.Chk_vacin.Checked = True
+                f.Cmb_Vaccin.SelectedIndex = 2
+            End Sub)
+        Dim second = Preview(f.Button3)
+        Assert.Equal({"RM-B2"}, Column(second, "book_id"))
+        Assert.Equal(#2/10/2013#, second.DataSource.Rows(0)("tt2"))
+        Assert.Equal(DBNull.Value, second.DataSource.Rows(0)("tt1"))
+        Run(Sub() f.Cmb_Vaccin.SelectedIndex = 0)
+        Assert.Equal({"RM-B1"}, Column(Preview(f.Button3), "book_id"))
+        Run(Sub() f.Cmb_Vaccin.SelectedIndex = 5)
+        Dim shown As New List(Of String)
+        Assert.Null(Preview(f.Button3, shown))
+        Assert.Equal({"Data empty"}, shown)
+    End Sub
+
+    <Fact>
+    Public Sub TetanusReportOfAChosenHospitalListsItsBooks()
+        Dim f = TetanusBooks()
+        Run(Sub()
+                f.chk_Center.Checked = True
+                f.cmb_Hcenter.SelectedIndex = 1
+            End Sub)
+        Dim rpt = Preview(f.Button3)
+        Assert.Equal({"RM-B3"}, Column(rpt, "book_id"))
+        Assert.Equal("ໂຮງໝໍມະໂຫສົດ", Text(rpt, "Text13"))
+        Assert.Equal({"RM-B3"}, Db.Rows("SELECT Book_id FROM RPT_MomVacin_List").Select(Function(r) r("book_id").ToString()))
+    End Sub
+
+    <Fact>
+    Public Sub PeriodFiltersSelectTheVisitsOfTheDayRangeTheMonthOrTheYear()
+        Book("RM-B1")
+        Visit("RM-V0", "RM-B1", Today, 1)
+        Visit("RM-V9", "RM-B1", If(Today.DayOfYear = 1, Today.AddDays(1), Today.AddDays(-1)), 2)
+        Visit("RM-V1", "RM-B1", #10/5/2013#, 1)
+        Visit("RM-V2", "RM-B1", #10/20/2013#, 2)
+        Visit("RM-V3", "RM-B1", #11/2/2013#, 3)
+        Dim f = Open(Of Frm_Report_MomCheck)("Reports", "Antenatal")
+        Assert.Equal({"RM-V0"}, Column(Preview(f.Button3), "bill_no"))
+        Run(Sub()
+                f.Chk_Month.Checked = True
+                f.DT_Month.Value = #10/1/2013#
+            End Sub)
+        Assert.Equal({"RM-V1", "RM-V2"}, Column(Preview(f.Button3), "bill_no"))
+        Run(Sub()
+                f.Chk_year.Checked = True
+                f.DT_year.Value = #1/1/2013#
+            End Sub)
+        Dim year = Preview(f.Button3)
+        Assert.Equal({"RM-V1", "RM-V2", "RM-V3"}, Column(year, "bill_no"))
+        Assert.Equal("ປະຈຳປີ 2013", Text(year, "T1"))
+        Run(Sub() f.DT_year.Value = #1/1/2012#)
+        Dim shown As New List(Of String)
+        Assert.Null(Preview(f.Button3, shown))
+        Assert.Equal({"Data empty"}, shown)
+    End Sub
+
+    <Fact>
+    Public Sub PlaceFiltersNarrowTheVisitsToTheMobileServiceOrAChosenDistrict()
+        Book("RM-B1")
+        Visit("RM-V1", "RM-B1", #10/5/2013#, 1, level:=3, place:="0101")
+        Visit("RM-V2", "RM-B1", #10/6/2013#, 2, level:=3, place:="0102")
+        Visit("RM-V3", "RM-B1", #10/7/2013#, 3, level:=5, place:="0102")
+        Dim f = Open(Of Frm_Report_MomCheck)("Reports", "Antenatal")
+        Run(Sub()
+                f.Chk_year.Checked = True
+                f.DT_year.Value = #1/1/2013#
+                f.Chk_Place.Checked = True
+                f.txt_Place.SelectedIndex = 1
+            End Sub)
+        Assert.Equal({"RM-V3"}, Column(Preview(f.Button3), "bill_no"))
+        Run(Sub()
+                f.txt_Place.SelectedIndex = 2
+                f.Chk_HPro.Checked = True
+                f.TxtPV_NM.SelectedIndex = 1
+                f.Chk_HDist.Checked = True
+                f.Cmb_HDist.SelectedIndex = 1
+            End Sub)
+        Dim rpt = Preview(f.Button3)
+        Assert.Equal({"RM-V1"}, Column(rpt, "bill_no"))
+        Assert.Equal("ໂຮງໝໍ ເມືອງຈັນທະບູລີ ນະຄອນຫຼວງວຽງຈັນ", Text(rpt, "Text13"))
+    End Sub
 End Class
