@@ -132,7 +132,18 @@ Namespace ADODB
                 End Function)
             If limit IsNot Nothing Then text = text.TrimEnd() & " LIMIT " & limit
             text = UnqualifiedSet(text)
+            text = PlainLiterals(text)
             Return text
+        End Function
+
+        ' N'..' is a Unicode literal to SQL Server; PostgreSQL types it as char, which compares with
+        ' no date (Next_Day=N'10/22/2013'). A plain literal takes the type of its other side.
+        Private Function PlainLiterals(ByVal sql As String) As String
+            Dim parts = Segments(sql)
+            For i = 0 To parts.Count - 2 Step 2
+                parts(i) = Regex.Replace(parts(i), "(?<![\w.])[nN]$", "")
+            Next
+            Return String.Concat(parts)
         End Function
 
         ' UPDATE t SET t.col = ..., t.col2 = ...: PostgreSQL wants the SET columns unqualified.
