@@ -84,6 +84,12 @@ Public Class ReportMomTests
         Dim byBook = Preview(f.Button3)
         Assert.IsType(Of Report_MomCheck)(byBook)
         Assert.Equal({"RM-V1", "RM-V2"}, Column(byBook, "bill_no"))
+        Db.Exec("UPDATE AP_Check_list SET Next_Day = '2013-11-20' WHERE Bill_no = 'RM-V2'")
+        Run(Sub()
+                f.chk_next_day.Checked = True
+                f.txt_Next_Day.Value = #11/20/2013#
+            End Sub)
+        Assert.Equal({"RM-V2"}, Column(Preview(f.Button3), "bill_no"))
     End Sub
 
     <Fact>
