@@ -23,6 +23,8 @@ Public Class ReportMomTests
         Db.Exec("DELETE FROM AP_Check WHERE Bill_no LIKE 'RM-%'")
         Db.Exec("DELETE FROM AP_Books_Item WHERE Bill_no LIKE 'RM-%'")
         Db.Exec("DELETE FROM AP_Books WHERE Bill_no LIKE 'RM-%'")
+        Db.Exec("DELETE FROM RPT_MomVacin_List WHERE Book_id LIKE 'RM-%'")
+        Db.Exec("DELETE FROM RPT_Momcheck WHERE Health_Service_id IN ('0101', 'H01', 'H02')")
     End Sub
 
     ''' <summary>A mother's book in the login's village, district and province.</summary>
@@ -271,5 +273,28 @@ Public Class ReportMomTests
         Dim rpt = Preview(f.Button3)
         Assert.Equal({"RM-V1"}, Column(rpt, "bill_no"))
         Assert.Equal("ໂຮງໝໍ ເມືອງຈັນທະບູລີ ນະຄອນຫຼວງວຽງຈັນ", Text(rpt, "Text13"))
+    End Sub
+
+    <Fact>
+    Public Sub ConditionFiltersKeepTheVisitsOfTheChosenNumberAndExpectedBirth()
+        Book("RM-B1")
+        Book("RM-B2")
+        Db.Exec("UPDATE AP_Books SET Expect_Date = '2014-03-01' WHERE Bill_no = 'RM-B2'")
+        Visit("RM-V1", "RM-B1", #10/5/2013#, 4)
+        Visit("RM-V2", "RM-B2", #10/6/2013#, 4)
+        Visit("RM-V3", "RM-B2", #10/7/2013#, 5)
+        Dim f = Open(Of Frm_Report_MomCheck)("Reports", "Antenatal")
+        Run(Sub()
+                f.Chk_year.Checked = True
+                f.DT_year.Value = #1/1/2013#
+                f.Chk_Mom.Checked = True
+                f.Cmb_Mom.SelectedIndex = 4
+            End Sub)
+        Assert.Equal({"RM-V1", "RM-V2"}, Column(Preview(f.Button3), "bill_no"))
+        Run(Sub()
+                f.chk_Birth_Date.Checked = True
+                f.txt_Birth_Date.Value = #3/1/2014#
+            End Sub)
+        Assert.Equal({"RM-V2"}, Column(Preview(f.Button3), "bill_no"))
     End Sub
 End Class
