@@ -252,7 +252,7 @@ Public Class Frm_Report_MomCheck
 
 
                         Pro = rpt.ReportDefinition.ReportObjects("T1")
-                        Pro.Text = "ປະຈຳເດືອນ " & DT_Month.Value.Month & "/" & DT_year.Value.Year
+                        Pro.Text = "ປະຈຳເດືອນ " & DT_Month.Value.Month & "/" & DT_Month.Value.Year
 
 
                     Else
@@ -291,7 +291,7 @@ Public Class Frm_Report_MomCheck
 
 
                         Pro = rpt.ReportDefinition.ReportObjects("T1")
-                        Pro.Text = "ປະຈຳເດືອນ " & DT_Month.Value.Month & "/" & DT_year.Value.Year
+                        Pro.Text = "ປະຈຳເດືອນ " & DT_Month.Value.Month & "/" & DT_Month.Value.Year
 
 
                     Else
@@ -343,7 +343,7 @@ Public Class Frm_Report_MomCheck
 
 
                     Pro = rpt.ReportDefinition.ReportObjects("T1")
-                    Pro.Text = "ປະຈຳເດືອນ " & DT_Month.Value.Month & "/" & DT_year.Value.Year
+                    Pro.Text = "ປະຈຳເດືອນ " & DT_Month.Value.Month & "/" & DT_Month.Value.Year
 
 
                 Else
@@ -434,7 +434,7 @@ Public Class Frm_Report_MomCheck
 
 
                     Pro = rpt.ReportDefinition.ReportObjects("T1")
-                    Pro.Text = "ປະຈຳເດືອນ " & DT_Month.Value.Month & "/" & DT_year.Value.Year
+                    Pro.Text = "ປະຈຳເດືອນ " & DT_Month.Value.Month & "/" & DT_Month.Value.Year
 
 
                 Else
@@ -520,7 +520,7 @@ Public Class Frm_Report_MomCheck
 
 
                     Pro = rpt.ReportDefinition.ReportObjects("T1")
-                    Pro.Text = "ປະຈຳເດືອນ " & DT_Month.Value.Month & "/" & DT_year.Value.Year
+                    Pro.Text = "ປະຈຳເດືອນ " & DT_Month.Value.Month & "/" & DT_Month.Value.Year
 
 
                 Else

@@ -258,7 +258,7 @@ Public Class Frm_Report_Mom_Vaccin
             ElseIf Chk_Month.Checked = True Then
 
                 txtHed = ExportRpt.ReportDefinition.ReportObjects("T1")
-                txtHed.Text = "ປະຈຳເດືອນ " & DT_Month.Value.Month & "/" & Me.DT_year.Value.Year
+                txtHed.Text = "ປະຈຳເດືອນ " & DT_Month.Value.Month & "/" & Me.DT_Month.Value.Year
 
             Else
 

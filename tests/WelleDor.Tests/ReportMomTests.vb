@@ -117,6 +117,7 @@ Public Class ReportMomTests
         Assert.Equal(1, CInt(row("have90unit")))
         Assert.Equal(1, CInt(row("chk2_vill")))
         Assert.Equal(0, CInt(row("chk4_vill")))
+        Assert.Equal("ປະຈຳເດືອນ 10/2013", Text(rpt, "T1"))
     End Sub
 
     ''' <summary>Visits of 2013 at the central hospitals H01 (three, one by the mobile service) and H02 (one).</summary>
