@@ -166,7 +166,7 @@ Public Class CheckTests
         Assert.Equal({Book & "-00001", "120", "0101"}, {s("bill_no"), s("blood_pressure"), s("health_service_id")})
         Assert.Equal({1, 1}, {s("count_check"), s("have_90_unit")})
         Dim b = Db.Rows("SELECT * FROM AP_Books WHERE Bill_no = @p1", Book).Single()
-        Assert.Equal({"1", #8/20/2026#, 0}, {b("vaccin_no"), b("vaccin_date"), b("vaccin_check")})
+        Assert.Equal({1, #8/20/2026#, 0}, {b("vaccin_no"), b("vaccin_date"), b("vaccin_check")})
         Assert.Equal(#3/25/2026#, Db.Scalar("SELECT Vacin_Date FROM AP_Books_Item WHERE Bill_no = @p1 AND Vaccin_No = '1'", Book))
     End Sub
 
