@@ -384,10 +384,9 @@ Public Class Frm_Mom_Check
         ' numeric order because the suffix is always five zero-padded digits.
         LoadRs("SELECT top 1 Bill_no from AP_Mom_Check_list  where office=N'" & SqlText(MDST) & "' and Book_id=N'" & SqlText(txtBook_Id.Text) & "'  Order by Bill_no DESC", rs)
         If rs.RecordCount <> 0 Then
-            ' The five-digit suffix starts at position 10 only when the book id is eight
-            ' characters long. Example: "AB123456-00007" gives "00007", Val makes 7, and Format
-            ' gives "00008".
-            str = Format(Val(Mid(rs.Fields("Bill_no").Value, 10, 14)) + 1, "00000")
+            ' The five-digit suffix follows the book id and its dash. Example: "AB123456-00007"
+            ' gives "00007", Val makes 7, and Format gives "00008".
+            str = Format(Val(Mid(rs.Fields("Bill_no").Value, Len(txtBook_Id.Text) + 2)) + 1, "00000")
         Else
             str = "00001"
         End If

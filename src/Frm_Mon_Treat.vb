@@ -327,7 +327,7 @@ Public Class Frm_Mon_Treat
 
         If rs.RecordCount <> 0 Then
 
-            Id = Format((Val(Mid(rs.Fields("Bill_no").Value, 10, 14)) + 1), "00000")
+            Id = Format((Val(Mid(rs.Fields("Bill_no").Value, Len(txtBook_Id.Text) + 2)) + 1), "00000")
         Else
             Id = "00001"
         End If

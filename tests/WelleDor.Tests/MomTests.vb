@@ -8,8 +8,8 @@ Imports WelleDor
 Public Class MomTests
     Implements IDisposable
 
-    ' Eight-character books: both forms read the visit counter from Bill_no position 10.
-    Private Const CheckBook As String = "MOMC0001", TreatBook As String = "MOMT0001"
+    ' Books of 8 and 11 characters, the lengths the mother and antenatal forms were written for.
+    Private Const CheckBook As String = "MOMC0001", TreatBook As String = "MOMT0000123"
     Private Const CheckCode As String = "8850000000107", TreatCode As String = "8850000000206"
     Private Const NoMother As String = "ກະລຸນາເລືອກລູກຄ້າກ່ອນ !", NoBook As String = "ກະລຸນາໃສ່ເລກທີ່ປື້ມກ່ອນ !"
     Private ReadOnly level As Integer
@@ -208,7 +208,9 @@ Public Class MomTests
 
     <Theory>
     <InlineData("check", CheckBook, "AP_Mom_Check")>
+    <InlineData("check", TreatBook, "AP_Mom_Check")>
     <InlineData("treatment", TreatBook, "AP_Mom_Treat")>
+    <InlineData("treatment", CheckBook, "AP_Mom_Treat")>
     Public Sub TheNextVisitOfABookIsNumberedOnAndTheBookKeepsTheLast(ByVal form As String, ByVal book As String, ByVal table As String)
         Dim f = OpenNew(form)
         Run(Sub() Enter(f, "txtBook_Id", book))
