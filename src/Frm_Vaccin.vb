@@ -34,7 +34,7 @@ Public Class Frm_Vaccin
         ' A non-empty MWorkSetting must be a date that CDate can parse under the current culture,
         ' or an exception is thrown here.
         If AllUser.MWorkSetting = "" Then txt_dt.Value = Date.Today _
-               Else : txt_dt.Value = CDate(AllUser.MWorkSetting)
+               Else txt_dt.Value = CDate(AllUser.MWorkSetting)
     End Sub
 
     Private Function SqlText(ByVal value As String) As String

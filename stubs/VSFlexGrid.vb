@@ -54,16 +54,23 @@ Namespace AxVSFlex8U
                 Return String.Join("|", Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.HeaderText))
             End Get
             Set(ByVal value As String)
-                MyBase.Rows.Clear()
-                Columns.Clear()
-                For Each part In value.Split("|"c)
+                ' As in VSFlexGrid, the rows already there are kept; only the columns change.
+                Dim parts = value.Split("|"c)
+                While Columns.Count > parts.Length
+                    Columns.RemoveAt(Columns.Count - 1)
+                End While
+                While Columns.Count < parts.Length
+                    Columns.Add(New DataGridViewTextBoxColumn)
+                End While
+                For i = 0 To parts.Length - 1
+                    Dim part = parts(i)
                     Dim align = DataGridViewContentAlignment.MiddleLeft
                     If part.StartsWith("^") Then align = DataGridViewContentAlignment.MiddleCenter
                     If part.StartsWith(">") Then align = DataGridViewContentAlignment.MiddleRight
                     If part.StartsWith("<") OrElse part.StartsWith("^") OrElse part.StartsWith(">") Then part = part.Substring(1)
-                    Dim column As New DataGridViewTextBoxColumn With {.HeaderText = part.Trim(), .SortMode = DataGridViewColumnSortMode.NotSortable}
-                    column.DefaultCellStyle.Alignment = align
-                    Columns.Add(column)
+                    Columns(i).HeaderText = part.Trim()
+                    Columns(i).SortMode = DataGridViewColumnSortMode.NotSortable
+                    Columns(i).DefaultCellStyle.Alignment = align
                 Next
             End Set
         End Property
