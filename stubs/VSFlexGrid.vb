@@ -135,6 +135,8 @@ Namespace AxVSFlex8U
 
         Protected Overrides Sub OnMouseUp(ByVal e As MouseEventArgs)
             MyBase.OnMouseUp(e)
+            ' The second mouse-up of a double-click that closed the form finds the grid gone.
+            If IsDisposed Then Return
             RaiseEvent MouseUpEvent(Me, New _IVSFlexGridEvents_MouseUpEvent(CShort(If(e.Button = MouseButtons.Right, 2, 1)), 0, e.X, e.Y))
         End Sub
 
