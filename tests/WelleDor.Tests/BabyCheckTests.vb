@@ -38,7 +38,7 @@ Public Class BabyCheckTests
     ' Types the text into the box and presses Enter (inside Run).
     Private Sub Enter(ByVal box As TextBox, ByVal text As String)
         box.Text = text
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, New Object() {New KeyEventArgs(Keys.Enter)})
+        Press(box)
     End Sub
 
     Private Function NewCheck() As Frm_baby_Check

@@ -29,7 +29,7 @@ Public Class CheckTests
     ' Types text into a box and presses Enter, as at the keyboard.
     Private Sub Enter(ByVal box As TextBox, ByVal text As String)
         box.Text = text
-        box.GetType().GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, New Object() {New KeyEventArgs(Keys.Enter)})
+        Press(box)
     End Sub
 
     ' Sets the login's permission level and scope (FrmLogin's radio and district box).

@@ -29,10 +29,6 @@ Public Class GrowthTests
     End Sub
 
     ''' <summary>Presses a key in a box, as the keyboard does.</summary>
-    Private Sub Press(ByVal box As Control, ByVal key As Keys)
-        box.GetType().GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, New Object() {New KeyEventArgs(key)})
-    End Sub
-
     ''' <summary>Types text at the caret, one key at a time.</summary>
     Private Sub Type(ByVal box As TextBox, ByVal text As String)
         box.Focus()

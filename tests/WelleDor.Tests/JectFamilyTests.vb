@@ -32,7 +32,7 @@ Public Class JectFamilyTests
 
     ''' <summary>Presses Enter in a box, as the keyboard does.</summary>
     Private Sub Enter(ByVal box As TextBox)
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, New Object() {New KeyEventArgs(Keys.Enter)})
+        Press(box)
     End Sub
 
     Private Function Doses() As List(Of Dictionary(Of String, Object))

@@ -59,7 +59,7 @@ Public Class MomTests
     Private Sub Enter(ByVal f As Form, ByVal box As String, ByVal text As String)
         Dim b = Ctl(Of TextBox)(f, box)
         b.Text = text
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(b, New Object() {New KeyEventArgs(Keys.Enter)})
+        Press(b)
     End Sub
 
     Private Sub Choose(ByVal f As Form, ByVal combo As String, ByVal item As String)

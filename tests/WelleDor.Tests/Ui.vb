@@ -119,6 +119,11 @@ Friend Module Ui
         If twice Then Raise(grid, "OnCellDoubleClick", cell)
     End Sub
 
+    ''' <summary>Presses a key on a control as the keyboard does, so its KeyDown handlers run. Call it inside Run.</summary>
+    Public Sub Press(ByVal box As Control, Optional ByVal key As Keys = Keys.Enter)
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, New Object() {New KeyEventArgs(key)})
+    End Sub
+
     Private Sub Raise(ByVal grid As Control, ByVal method As String, ByVal args As EventArgs)
         grid.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, New Object() {args})
     End Sub
