@@ -19,3 +19,9 @@ CREATE TABLE AP_Customers (
   Cust_id varchar(20) PRIMARY KEY,
   Cust_nmL varchar(200) NOT NULL DEFAULT ''
 );
+
+-- The vaccines that the baby-vaccine report counts by code; the names are placeholders.
+INSERT INTO AP_Vaccin_Category (Vaccin_ID, Name_Lao, Name_Eng) VALUES
+  ('01', 'ວັກຊີນ 01', 'Vaccine 01'), ('02.01', 'ວັກຊີນ 02.01', 'Vaccine 02.01'),
+  ('03.01', 'ວັກຊີນ 03.01', 'Vaccine 03.01'), ('03.02', 'ວັກຊີນ 03.02', 'Vaccine 03.02'),
+  ('03.03', 'ວັກຊີນ 03.03', 'Vaccine 03.03'), ('06.01', 'ວັກຊີນ 06.01', 'Vaccine 06.01');

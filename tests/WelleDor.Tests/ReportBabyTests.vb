@@ -20,7 +20,6 @@ Public Class ReportBabyTests
             End Sub)
         Db.Exec("DELETE FROM AP_Baby_Check_list WHERE Book_id LIKE 'RB-T%'")
         Db.Exec("DELETE FROM AP_Baby_Vaccin WHERE Book_id LIKE 'RB-T%'")
-        Db.Exec("DELETE FROM AP_Vaccin_Category WHERE Name_Eng LIKE 'RB %'")
         Db.Exec("DELETE FROM AP_Brith_Data_list WHERE Book_id LIKE 'RB-T%'")
         Db.Exec("DELETE FROM AP_Brith_Data WHERE Book_id LIKE 'RB-T%'")
         Db.Exec("DELETE FROM AP_Books WHERE Bill_no LIKE 'RB-T%'")
@@ -150,7 +149,6 @@ Public Class ReportBabyTests
 
     <Fact>
     Public Sub BabyVaccinDetailedReportFiltersByVaccineAndPlace()
-        Db.Exec("INSERT INTO AP_Vaccin_Category (Vaccin_ID, Name_Lao, Name_Eng) VALUES ('01', 'ວັກຊີນ ໜຶ່ງ', 'RB One'), ('03.01', 'ວັກຊີນ ສາມ', 'RB Three')")
         AddVaccination("01", "2013-01-15", "2013-10-09", 3)
         AddVaccination("03.01", "2013-01-15", "2013-10-10", 1)
         AddVaccination("01", "2013-01-15", "2013-10-11", 1, "H01")
@@ -163,10 +161,10 @@ Public Class ReportBabyTests
         Assert.Equal({"2013-10-09", "2013-10-10"}, Column(r, "Vaccin_Date").Select(Function(d) CDate(d).ToString("yyyy-MM-dd")).OrderBy(Function(d) d))
         Run(Sub()
                 f.Chk_Vaccin.Checked = True
-                f.Cmb_Vaccin.SelectedItem = "RB Three"
+                f.Cmb_Vaccin.SelectedItem = "Vaccine 03.01"
             End Sub)
         r = Preview(f.Button3)
-        Assert.Equal({"ວັກຊີນ ສາມ"}, Column(r, "Name_Lao"))
+        Assert.Equal({"ວັກຊີນ 03.01"}, Column(r, "Name_Lao"))
         ' The next appointment day.
         Db.Exec("UPDATE AP_Baby_Vaccin SET Next_Day = '2013-11-09' WHERE Vaccin_Date = '2013-10-09'")
         Run(Sub()
@@ -175,7 +173,7 @@ Public Class ReportBabyTests
                 f.txt_Next_Day.Value = #11/9/2013#
             End Sub)
         r = Preview(f.Button3)
-        Assert.Equal({"ວັກຊີນ ໜຶ່ງ"}, Column(r, "Name_Lao"))
+        Assert.Equal({"ວັກຊີນ 01"}, Column(r, "Name_Lao"))
         Run(Sub()
                 f.chk_next_day.Checked = False
                 f.Chk_Time.Checked = True
