@@ -5,9 +5,12 @@ Imports System.Reflection
 Public Class LogoTests
     Implements IDisposable
 
-    Private ReadOnly png As String = IO.Path.Combine(IO.Path.GetTempPath(), "welledor-logo-test.png")
+    ' The image lies alone in a folder of its own, where the file dialog opens.
+    Private ReadOnly folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "welledor-logo-test")
+    Private ReadOnly png As String = IO.Path.Combine(folder, "logo.png")
 
     Public Sub New()
+        IO.Directory.CreateDirectory(folder)
         Using b As New Bitmap(8, 6)
             b.SetPixel(1, 1, Color.Red)
             b.Save(png, Imaging.ImageFormat.Png)
@@ -22,7 +25,7 @@ Public Class LogoTests
                 Next
             End Sub)
         Db.Exec("UPDATE AP_Airline_info SET com_Logo = NULL WHERE ID = 'APIS'")
-        IO.File.Delete(png)
+        IO.Directory.Delete(folder, True)
     End Sub
 
     ''' <summary>Clicks the choose button and, in the file dialog it opens, types the file name and clicks Open.</summary>
@@ -38,6 +41,7 @@ Public Class LogoTests
                                            open.PerformClick()
                                        End Sub
                 timer.Start()
+                f.OpenFileDialog1.InitialDirectory = IO.Path.GetDirectoryName(file)
                 Try
                     f.BtnBrowse.PerformClick()
                 Finally
