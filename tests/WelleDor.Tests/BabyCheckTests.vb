@@ -20,11 +20,7 @@ Public Class BabyCheckTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Run(Sub()
-                For Each f In Application.OpenForms.OfType(Of Frm_baby_Check)().ToList()
-                    f.Close()
-                Next
-            End Sub)
+        CloseScreens()
         Clean()
     End Sub
 

@@ -23,7 +23,7 @@ Public Class CheckTests
         Db.Exec("DELETE FROM AP_Books WHERE Bill_no LIKE 'CHKTEST%'")
         Db.Exec("DELETE FROM AP_Location_ForCheck WHERE Locat_nm = @p1", Clinic)
         Scope(0)
-        Run(Sub() Application.OpenForms.OfType(Of Frm_Check)().ToList().ForEach(Sub(f) f.Close()))
+        CloseScreens()
     End Sub
 
     ' Types text into a box and presses Enter, as at the keyboard.

@@ -18,11 +18,7 @@ Public Class GrowthTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Run(Sub()
-                For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) TypeOf x Is Frm_baby_Chart OrElse TypeOf x Is FrmHealth OrElse TypeOf x Is FrmHealth_heigth_for_age_Giels).ToList()
-                    f.Close()
-                Next
-            End Sub)
+        CloseScreens()
         Db.Exec("DELETE FROM AP_Baby_Chart WHERE Baby_ID LIKE 'GRW-%'")
         Db.Exec("DELETE FROM AP_Brith_Data_list WHERE Book_id LIKE 'GRW-%'")
         Db.Exec("DELETE FROM AP_Books WHERE Bill_no LIKE 'GRW-%'")

@@ -19,11 +19,7 @@ Public Class JectFamilyTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Run(Sub()
-                For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) TypeOf x Is Frm_Ject OrElse TypeOf x Is Frm_family_plane).ToList()
-                    f.Close()
-                Next
-            End Sub)
+        CloseScreens()
         For Each t In {"AP_Ject_list", "AP_Ject", "AP_Family_plane", "AP_Mom_Check_list"}
             Db.Exec("DELETE FROM " & t & " WHERE Book_id IN (@p1, @p2)", Book, Book2)
         Next

@@ -19,11 +19,7 @@ Public Class LogoTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Run(Sub()
-                For Each f In Application.OpenForms.OfType(Of WelleDor.FrmAirline_Info)().ToList()
-                    f.Close()
-                Next
-            End Sub)
+        CloseScreens()
         Db.Exec("UPDATE AP_Airline_info SET com_Logo = NULL WHERE ID = 'APIS'")
         IO.Directory.Delete(folder, True)
     End Sub

@@ -24,10 +24,8 @@ Public Class MomTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        CloseScreens()
         Run(Sub()
-                For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) TypeOf x Is Frm_Mom_Check OrElse TypeOf x Is Frm_Mon_Treat).ToList()
-                    f.Close()
-                Next
                 AllUser.Mpermiss_ID = level
             End Sub)
         Cleanup()

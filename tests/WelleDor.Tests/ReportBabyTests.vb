@@ -13,11 +13,7 @@ Public Class ReportBabyTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Run(Sub()
-                For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name.StartsWith("Frm_Report") OrElse TypeOf x Is FrmPreview).ToList()
-                    f.Close()
-                Next
-            End Sub)
+        CloseScreens()
         Db.Exec("DELETE FROM AP_Baby_Check_list WHERE Book_id LIKE 'RB-T%'")
         Db.Exec("DELETE FROM AP_Baby_Vaccin WHERE Book_id LIKE 'RB-T%'")
         Db.Exec("DELETE FROM AP_Brith_Data_list WHERE Book_id LIKE 'RB-T%'")

@@ -11,11 +11,7 @@ Public Class ReportMomTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Cleanup()
-        Run(Sub()
-                For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) TypeOf x Is FrmPreview OrElse TypeOf x Is Frm_Report_MomCheck OrElse TypeOf x Is Frm_Report_Mom_Vaccin).ToList()
-                    f.Close()
-                Next
-            End Sub)
+        CloseScreens()
     End Sub
 
     Private Shared Sub Cleanup()

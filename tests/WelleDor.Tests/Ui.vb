@@ -128,6 +128,15 @@ Friend Module Ui
         grid.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, New Object() {args})
     End Sub
 
+    ''' <summary>Closes the screens a test opened, leaving the login and the main window.</summary>
+    Public Sub CloseScreens()
+        Run(Sub()
+                For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso Not TypeOf x Is WelleDor.FrmLogin AndAlso Not TypeOf x Is WelleDor.FrmWelleDor).ToList()
+                    f.Close()
+                Next
+            End Sub)
+    End Sub
+
     Public Function AllControls(ByVal parent As Control) As IEnumerable(Of Control)
         Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(AllControls(c)))
     End Function

@@ -10,11 +10,7 @@ Public Class VaccinTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Run(Sub()
-                For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) TypeOf x Is WelleDor.Frm_Vaccin OrElse TypeOf x Is WelleDor.FrmVaccin_item).ToList()
-                    f.Close()
-                Next
-            End Sub)
+        CloseScreens()
         Db.Exec("DELETE FROM AP_Vaccin_Category; INSERT INTO AP_Vaccin_Category SELECT * FROM vaccin_kept; DROP TABLE vaccin_kept; DELETE FROM AP_Customers WHERE Cust_id = 'VT01'")
     End Sub
 
