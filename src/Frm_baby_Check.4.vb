@@ -372,7 +372,9 @@ Partial Public Class Frm_baby_Check
         ' Setting Text raises TextChanged again. The formatted text, such as "3,251" from
         ' "3250.6", is still numeric and formats to itself, so the second pass changes nothing.
         ' Weight is rounded to whole units, and the grouping mark follows the current culture.
+        ' Setting Text puts the caret at the start, so it goes back to the end for the next key.
         txtWeight.Text = Format(CDbl(txtWeight.Text), "#,##0")
+        txtWeight.SelectionStart = txtWeight.Text.Length
 
     End Sub
 End Class

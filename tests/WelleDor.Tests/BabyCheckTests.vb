@@ -131,7 +131,8 @@ Public Class BabyCheckTests
         Dim f = NewCheck()
         Run(Sub()
                 Enter(f.txtBook_Id, One)
-                f.txtWeight.Text = "3250"
+                Type(f.txtWeight, "3250")
+                Assert.Equal("3,250", f.txtWeight.Text)
                 f.txtEyes.SelectedIndex = 1
                 f.txtEyes_Comment.Text = "red"
                 f.txtMother_Powdered.SelectedIndex = 2

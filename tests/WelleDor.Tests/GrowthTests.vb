@@ -24,16 +24,6 @@ Public Class GrowthTests
         Db.Exec("DELETE FROM AP_Books WHERE Bill_no LIKE 'GRW-%'")
     End Sub
 
-    ''' <summary>Presses a key in a box, as the keyboard does.</summary>
-    ''' <summary>Types text at the caret, one key at a time.</summary>
-    Private Sub Type(ByVal box As TextBox, ByVal text As String)
-        box.Focus()
-        box.SelectionStart = box.Text.Length
-        For Each c In text
-            box.SelectedText = c
-        Next
-    End Sub
-
     Private Sub Chart(ByVal baby As String, ByVal days As Integer, ByVal weight As Integer, ByVal height As Integer)
         Db.Exec("INSERT INTO AP_Baby_Chart (DT_in, Birth_Date, Book_id, Baby_ID, Weight, Height) VALUES (@p1, '2026-01-10', 'GRW-1', @p2, @p3, @p4)",
                 New Date(2026, 1, 10).AddDays(days), baby, weight, height)

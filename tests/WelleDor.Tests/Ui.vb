@@ -119,6 +119,15 @@ Friend Module Ui
         If twice Then Raise(grid, "OnCellDoubleClick", cell)
     End Sub
 
+    ''' <summary>Types text at the end of a box, one key at a time as the keyboard does. Call it inside Run.</summary>
+    Public Sub Type(ByVal box As TextBox, ByVal text As String)
+        box.Focus()
+        box.SelectionStart = box.Text.Length
+        For Each c In text
+            box.SelectedText = c
+        Next
+    End Sub
+
     ''' <summary>Presses a key on a control as the keyboard does, so its KeyDown handlers run. Call it inside Run.</summary>
     Public Sub Press(ByVal box As Control, Optional ByVal key As Keys = Keys.Enter)
         GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, New Object() {New KeyEventArgs(key)})
