@@ -68,21 +68,18 @@ Public Class Frm_family_plane
         ' The INNER JOIN shows nothing when the record's book is missing from AP_Books. With no
         ' row found, the form keeps its defaults.
         With rs
-            str = "SELECT     AP_Mom_Check_list.Bill_no, AP_Mom_Check_list.Vaccin_Date, AP_Mom_Check_list.Book_id, AP_Mom_Check_list.Bar_Code, AP_Mom_Check_list.M_Name," & _
-                     "AP_Mom_Check_list.Health_Service, " & _
-                     "     AP_Mom_Check_list.Blood_Pressure, AP_Mom_Check_list.Uterus_Position, AP_Mom_Check_list.Uterus_Hole, AP_Mom_Check_list.Watering, AP_Mom_Check_list.Breast_Milk, " & _
-                      "         AP_Mom_Check_list.Place, AP_Mom_Check_list.Remark, AP_Mom_Check_list.Stff_Id, AP_Mom_Check_list.Get_date, AP_Mom_Check_list.lst_usr, AP_Mom_Check_list.Pc_nm,  " & _
-                  "   AP_Mom_Check_list.cnt, AP_Books.Mobile1" & _
-                            "   FROM         AP_Mom_Check_list INNER JOIN  " & _
-                        "             AP_Books ON AP_Mom_Check_list.Book_id = AP_Books.Bill_no WHERE    AP_Mom_Check_list.Bill_no='" & SqlText(AllUser.SaleID) & "' "
+            str = "SELECT     AP_Family_plane.Bill_no, AP_Family_plane.Bill_Dt, AP_Family_plane.Book_id, AP_Family_plane.Bar_Code, AP_Family_plane.M_Name," & _
+                      "         AP_Family_plane.plane_nm, AP_Family_plane.Remark, AP_Family_plane.Stff_Id, AP_Books.Mobile1" & _
+                            "   FROM         AP_Family_plane INNER JOIN  " & _
+                        "             AP_Books ON AP_Family_plane.Book_id = AP_Books.Bill_no WHERE    AP_Family_plane.Bill_no='" & SqlText(AllUser.SaleID) & "' "
             LoadRs(str, rs)
             If .RecordCount <> 0 Then
                 txtBill_no.Text = .Fields("Bill_no").Value.ToString
-                txt_dt.Value = .Fields("Vaccin_Date").Value
+                txt_dt.Value = .Fields("Bill_Dt").Value
                 txtBook_Id.Text = .Fields("Book_id").Value.ToString
                 txtBar_Code.Text = .Fields("Bar_Code").Value.ToString
                 txtName.Text = .Fields("M_Name").Value.ToString
-                txtPlace.Text = .Fields("Place").Value.ToString
+                txtPlace.Text = .Fields("plane_nm").Value.ToString
                 txtrematk.Text = .Fields("Remark").Value.ToString
                 txtStff_Id.Text = .Fields("Stff_Id").Value.ToString
 

@@ -20,7 +20,7 @@ Public Class JectFamilyTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseScreens()
-        For Each t In {"AP_Ject_list", "AP_Ject", "AP_Family_plane", "AP_Mom_Check_list"}
+        For Each t In {"AP_Ject_list", "AP_Ject", "AP_Family_plane"}
             Db.Exec("DELETE FROM " & t & " WHERE Book_id IN (@p1, @p2)", Book, Book2)
         Next
         Db.Exec("DELETE FROM AP_Books WHERE Bill_no IN (@p1, @p2)", Book, Book2)
@@ -154,7 +154,7 @@ Public Class JectFamilyTests
     End Sub
 
     <Fact>
-    Public Sub FamilyPlaneSavesTheTickedMethodsAndCounselling()
+    Public Sub FamilyPlaneSavesTheTickedMethodsAndCounsellingAndOpensTheVisitAgain()
         Dim f = Open(Of Frm_family_plane)("New", "Family planning")
         Assert.Equal("-00001", Run(Function() f.txtBill_no.Text))
         Assert.Equal({"ກະລຸນາໃສ່ເລກທີ່ປື້ມກ່ອນ !"}, Messages(Sub() f.BtnSave.PerformClick()))
@@ -162,30 +162,28 @@ Public Class JectFamilyTests
                 f.txtBook_Id.Text = Book
                 Enter(f.txtBook_Id)
                 Assert.Equal({"ນາງ " & Book, "88" & Book, Saved}, {f.txtName.Text, f.txtBar_Code.Text, f.txtBill_no.Text})
+                f.txt_dt.Value = New Date(2026, 3, 4)
                 f.Chk1.Checked = True
                 Assert.Equal({"1", "0"}, {f.txtid1.Text, f.txtqty1.Text})
                 f.txtqty1.Text = "10"
                 f.chk5.Checked = True
                 f.txtqty5.Text = "1"
                 f.txtPlace.SelectedIndex = 1
+                f.txtrematk.Text = "r1"
             End Sub)
         Assert.Equal({Done}, Messages(Sub() f.BtnSave.PerformClick()))
         Dim r = Db.Rows("SELECT * FROM AP_Family_plane WHERE Book_id = @p1", Book).Single()
         Assert.Equal({Saved, "1", "10", "1", "1", "0", "0", "2", "ແພດບໍລິການຢູ່ບ້ານ", "WD01", "ນາງ " & Book},
                      {"bill_no", "txtid1", "txtqty1", "txtid5", "txtqty5", "txtid2", "txtqty2", "plne_id", "plane_nm", "office", "m_name"}.Select(Function(c) CStr(r(c))))
-    End Sub
 
-    <Fact>
-    Public Sub FamilyPlaneOpensASavedBillAsItsLoadDataReadsIt()
-        ' LoadData reads the bill from AP_Mom_Check_list, as it is written.
-        Db.Exec("INSERT INTO AP_Mom_Check_list (Bill_no, Vaccin_Date, Book_id, Bar_Code, M_Name, Place, Remark, Stff_Id) VALUES (@p1, '2026-03-04', @p2, @p3, @p4, 'ແພດບໍລິການຢູ່ບ້ານ', 'r1', 'U001')",
-                Saved, Book, "88" & Book, "ນາງ " & Book)
-        Dim f = Open(Of Frm_family_plane)("Open saved", "Family planning", Saved)
+        ' Open saved reads the visit back from AP_Family_plane.
+        Dim g = Open(Of Frm_family_plane)("Open saved", "Family planning", Saved)
         Run(Sub()
+                Assert.NotSame(f, g)
                 Assert.Equal({Saved, Book, "88" & Book, "ນາງ " & Book, "ແພດບໍລິການຢູ່ບ້ານ", "r1"},
-                             {f.txtBill_no.Text, f.txtBook_Id.Text, f.txtBar_Code.Text, f.txtName.Text, f.txtPlace.Text, f.txtrematk.Text})
-                Assert.Equal(New Date(2026, 3, 4), f.txt_dt.Value.Date)
-                Assert.False(f.txtBill_no.Enabled)
+                             {g.txtBill_no.Text, g.txtBook_Id.Text, g.txtBar_Code.Text, g.txtName.Text, g.txtPlace.Text, g.txtrematk.Text})
+                Assert.Equal(New Date(2026, 3, 4), g.txt_dt.Value.Date)
+                Assert.False(g.txtBill_no.Enabled)
             End Sub)
     End Sub
 
