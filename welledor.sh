@@ -18,7 +18,7 @@ case "${1:-}" in
   test)
     db/build.sh --fresh
     dotnet build tests/WelleDor.Tests -nologo -v q
-    xvfb-run -a dotnet test tests/WelleDor.Tests --no-build -nologo
+    xvfb-run -a -s "-noreset" dotnet test tests/WelleDor.Tests --no-build -nologo
     ;;
   start)
     db/build.sh

@@ -143,6 +143,10 @@ Friend Module Ui
                 For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso Not TypeOf x Is WelleDor.FrmLogin AndAlso Not TypeOf x Is WelleDor.FrmWelleDor).ToList()
                     f.Close()
                 Next
+                ' Fonts and graphics left to the finalizer are freed now, while this thread waits:
+                ' libgdiplus corrupts its heap when the finalizer frees them as this thread draws.
+                GC.Collect()
+                GC.WaitForPendingFinalizers()
             End Sub)
     End Sub
 
