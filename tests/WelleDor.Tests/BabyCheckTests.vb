@@ -52,11 +52,6 @@ Public Class BabyCheckTests
             End Sub)
     End Sub
 
-    ' The twins share a birth number, which is all the list is ordered by, so their rows come in either order.
-    Private Shared Function RowOf(ByVal grid As AxVSFlex8U.AxVSFlexGrid, ByVal babyId As String) As Integer
-        Return Enumerable.Range(1, grid.Rows - 1).First(Function(r) grid.TextMatrix(r, 4) = babyId)
-    End Function
-
     <Fact>
     Public Sub BookWithTwoBabiesListsBothAndLoadsThePickedRow()
         Dim f = NewCheck()
@@ -65,11 +60,12 @@ Public Class BabyCheckTests
                 Assert.True(f.GroupBox1.Visible)
                 Assert.Equal(3, f.FG2.Rows)
                 Assert.Equal("", f.txtbaby_id.Text)
-                ClickRow(f.FG2, RowOf(f.FG2, Twins & ".02"))
+                ' The twins share a birth number, which is all the list is ordered by, so their rows come in either order.
+                ClickRow(f.FG2, RowOf(f.FG2, 4, Twins & ".02"))
                 f.Button5.PerformClick()
                 Assert.Equal(Twins & ".02", f.txtbaby_id.Text)
                 Assert.Equal("Twin B", f.txt_Baby_Name.Text)
-                ClickRow(f.FG2, RowOf(f.FG2, Twins & ".01"), True)
+                ClickRow(f.FG2, RowOf(f.FG2, 4, Twins & ".01"), True)
                 Assert.Equal(Twins & ".01", f.txtbaby_id.Text)
                 Assert.Equal("8810000000048", f.txtBaby_Barcode.Text)
                 f.Button3.PerformClick()
@@ -93,7 +89,7 @@ Public Class BabyCheckTests
         found(Sub() Dialogs(Sub() f.Button2.PerformClick(),
                             Sub(picker)
                                 Dim fg = DirectCast(picker, FrmBaby_item).Fg
-                                Dim row = Enumerable.Range(1, fg.Rows - 1).First(Function(r) fg.TextMatrix(r, 3) = One & ".01")
+                                Dim row = RowOf(fg, 3, One & ".01")
                                 Assert.Equal(One, fg.TextMatrix(row, 1))
                                 ClickRow(fg, row, True)
                             End Sub))
@@ -167,7 +163,7 @@ Public Class BabyCheckTests
         Dim f = NewCheck()
         Run(Sub()
                 Enter(f.txtBook_Id, Twins)
-                ClickRow(f.FG2, RowOf(f.FG2, Twins & ".02"), True)
+                ClickRow(f.FG2, RowOf(f.FG2, 4, Twins & ".02"), True)
                 f.txtWeight.Text = "2900"
                 f.txtNavel.SelectedIndex = 1
             End Sub)

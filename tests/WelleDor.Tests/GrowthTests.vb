@@ -73,8 +73,7 @@ Public Class GrowthTests
         Dialogs(Sub() f.Button2.PerformClick(),
                 Sub(picker)
                     Dim grid = DirectCast(picker, FrmBaby_item).Fg
-                    Dim row = Enumerable.Range(1, grid.Rows - 1).First(Function(r) grid.TextMatrix(r, 3) = "GRW-2.01")
-                    ClickRow(grid, row, True)
+                    ClickRow(grid, RowOf(grid, 3, "GRW-2.01"), True)
                 End Sub)
         Run(Sub()
                 Assert.Equal("GRW-2", f.txtBook_Id.Text)

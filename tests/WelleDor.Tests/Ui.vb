@@ -119,6 +119,11 @@ Friend Module Ui
         If twice Then Raise(grid, "OnCellDoubleClick", cell)
     End Sub
 
+    ''' <summary>The first data row whose cell in the column holds the text.</summary>
+    Public Function RowOf(ByVal grid As AxVSFlex8U.AxVSFlexGrid, ByVal column As Integer, ByVal text As String) As Integer
+        Return Enumerable.Range(1, grid.Rows - 1).First(Function(r) grid.TextMatrix(r, column) = text)
+    End Function
+
     ''' <summary>Types text at the end of a box, one key at a time as the keyboard does. Call it inside Run.</summary>
     Public Sub Type(ByVal box As TextBox, ByVal text As String)
         box.Focus()
