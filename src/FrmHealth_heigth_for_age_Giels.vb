@@ -10,8 +10,8 @@ Public Class FrmHealth_heigth_for_age_Giels
     End Sub
     Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
         Dim XX, YY As Integer
-        XX = MousePosition.X
-        YY = MousePosition.Y
+        XX = Me.PointToClient(MousePosition).X
+        YY = Me.PointToClient(MousePosition).Y
         LBW1.Left = XX
         LBW1.Top = YY
 
@@ -84,28 +84,7 @@ Public Class FrmHealth_heigth_for_age_Giels
                         ' Each height band has its own offset so the dot lines up with the printed
                         ' chart scale. For example, y = 70 gives 615 - 364 + 98 = 349. Heights
                         ' outside 60 to 149 use the +130 offset.
-                        If y > 59 And y < 65 Then
-                            LB(i).Top = 615 - (y * 5.2) + 110
-                        Else
-                            If y > 64 And y < 76 Then
-                                LB(i).Top = 615 - (y * 5.2) + 98
-                            Else
-                                If y >= 76 And y < 86 Then
-                                    LB(i).Top = 615 - (y * 5.2) + 80
-                                Else
-                                    If y >= 86 And y < 106 Then
-                                        LB(i).Top = 615 - (y * 5.2) + 65
-                                    Else
-                                        If y >= 106 And y < 150 Then
-                                            LB(i).Top = 615 - (y * 5.2) + 45
-                                        Else
-                                            LB(i).Top = 615 - (y * 5.2) + 130
-                                        End If
-                                    End If
-                                End If
-                            End If
-
-                        End If
+                        LB(i).Top = HeightTop(y)
 
                         ' The 75 pixel margin is also used for LBW1 in Button1_Click.
                         LB(i).Left = x + 75
@@ -131,9 +110,18 @@ Public Class FrmHealth_heigth_for_age_Giels
         ' is 275.
         day = CInt(txtDay.Text / 1.825)
         n = CInt(txtWgt.Text)
-        LBW1.Top = 615 - ((n - 1) * 17.8) - 80
+        LBW1.Top = HeightTop(n)
         LBW1.Left = day + 75
     End Sub
+
+    Private Function HeightTop(ByVal y As Integer) As Integer
+        If y > 59 And y < 65 Then Return CInt(615 - (y * 5.2) + 110)
+        If y > 64 And y < 76 Then Return CInt(615 - (y * 5.2) + 98)
+        If y >= 76 And y < 86 Then Return CInt(615 - (y * 5.2) + 80)
+        If y >= 86 And y < 106 Then Return CInt(615 - (y * 5.2) + 65)
+        If y >= 106 And y < 150 Then Return CInt(615 - (y * 5.2) + 45)
+        Return CInt(615 - (y * 5.2) + 130)
+    End Function
 
 
     Private Sub Label114_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
