@@ -51,7 +51,7 @@ Public Class FrmVaccin_item
 
     Sub Lngs()
 
-        Fg.FormatString = "NO |<CustomerID|<Customer name     |<Customer type |<Phone number"
+        Fg.FormatString = "NO |<Vaccine code  |<Lao name                        |<English name                        |<Child age/Period                   |<Quantity          |<Remark        "
     End Sub
 
     Sub LngLao()
@@ -88,6 +88,7 @@ Public Class FrmVaccin_item
             .ShowDialog()
         End With
         Fg.Rows = 1
+        Sql = ""
         With rs
             Call LoadRs("select *  from AP_Customers WHERE Cust_id<>'' " & Sql & " order by Cust_id", rs)
             If .RecordCount > 0 Then

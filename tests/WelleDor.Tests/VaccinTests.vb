@@ -104,7 +104,7 @@ Public Class VaccinTests
         Run(Sub() WelleDor.AllUser.MDLanguage = 1)
         Try
             f = Open(Of WelleDor.FrmVaccin_item)("New", "Vaccine list")
-            Assert.Equal("CustomerID", Run(Function() f.Fg.TextMatrix(0, 1)))
+            Assert.Equal("Vaccine code", Run(Function() f.Fg.TextMatrix(0, 1)))
         Finally
             Run(Sub() WelleDor.AllUser.MDLanguage = 0)
         End Try
