@@ -144,6 +144,7 @@ Partial Public Class Frm_Check
                     End If
                 End If
             End If
+            .Close()
         End With
     End Sub
 
@@ -315,7 +316,9 @@ Partial Public Class Frm_Check
                 ' CDbl throws if Vaccin_No is null, because DBNull.ToString gives an empty string.
                 ' A value of 5 locks the visit-number selector.
                 QtyCK = CDbl(.Fields("Vaccin_No").Value.ToString)
-                txt_Birth_Date.Value = .Fields("Expect_Date").Value
+                If .Fields("Expect_Date").Value.ToString <> "" Then
+                    txt_Birth_Date.Value = .Fields("Expect_Date").Value
+                End If
                 If QtyCK = 5 Then
                     CheckBox2.Enabled = False
                     txt_TimeTh.Enabled = False
