@@ -698,7 +698,6 @@ Public Class Frm_Mom_Check
     End Sub
 
     Private Sub Cmb_Prov_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmb_Prov.SelectedIndexChanged
-        Cmb_Prov.Items.Clear()
         LoadRs("Select *  From AP_Province Where   PV_nm =N'" & SqlText(Trim(Cmb_Prov.Text)) & "'", rs)
         If rs.RecordCount > 0 Then
             txtProv_id.Text = Trim(rs.Fields("PV_ID").Value)

@@ -111,6 +111,7 @@ Public Class MomTests
                     Assert.Equal(c(1), Ctl(Of TextBox)(f, "txt_Place_ID").Text)
                     Assert.Equal({c(2)}, {"Cmb_Prov", "Cmb_HDist", "Cmb_Health", "Cmb_Center"}.Where(Function(n) Ctl(Of ComboBox)(f, n).Visible))
                     Choose(f, c(2), c(3))
+                    Assert.Equal(c(3), Ctl(Of ComboBox)(f, c(2)).SelectedItem)
                     Assert.Equal(c(3), Ctl(Of ComboBox)(f, c(2)).Text)
                     Assert.Equal(c(5), Ctl(Of TextBox)(f, c(4)).Text)
                 End Sub)
