@@ -286,7 +286,7 @@ Public Class Frm_Vaccin
             Exit Sub
         ElseIf txtName_Lao.Text = "" Then
             MsgBox("ກະລຸນາໃສ່ຊື່ຢາກ່ອນ !")
-            txtBook_Id.Focus()
+            txtName_Lao.Focus()
             Exit Sub
         End If
 
@@ -327,12 +327,19 @@ Public Class Frm_Vaccin
             Else
 
                 ' An existing code is replaced by deleting its row and inserting a new one, so
-                ' Get_date is reset to the server time on every save. These are two separate
-                ' commands, so a failing insert leaves the code with no row.
-                MDConnection.Conn.Execute("delete from AP_Vaccin_Category WHERE Vaccin_ID= '" & SqlText(txtBill_no.Text) & "'")
-                MDConnection.Conn.Execute("INSERT INTO    AP_Vaccin_Category (Vaccin_ID, Name_Lao, Name_Eng, Age_Period, Quantity, Remark, Stff_Id, Get_date, lst_usr, Pc_nm) " & _
-                          " VALUES('" & SqlText(txtBill_no.Text) & "', N'" & SqlText(txtName_Lao.Text) & "', N'" & SqlText(txtName_Eng.Text) & "', N'" & SqlText(txtAge_Period.Text) & "', N'" & SqlText(txtQuantity.Text) & "', N'" & SqlText(txtrematk.Text) & "', '" & _
-                         SqlText(txtStff_Id.Text) & "', Getdate(), N'" & SqlText(AllUser.MUserName) & "', '" & SqlText(AllUser.MDServerName) & "')")
+                ' Get_date is reset to the server time on every save. Both commands run in one
+                ' transaction, so a failing insert leaves the old row in place.
+                MDConnection.Conn.BeginTrans()
+                Try
+                    MDConnection.Conn.Execute("delete from AP_Vaccin_Category WHERE Vaccin_ID= '" & SqlText(txtBill_no.Text) & "'")
+                    MDConnection.Conn.Execute("INSERT INTO    AP_Vaccin_Category (Vaccin_ID, Name_Lao, Name_Eng, Age_Period, Quantity, Remark, Stff_Id, Get_date, lst_usr, Pc_nm) " & _
+                              " VALUES('" & SqlText(txtBill_no.Text) & "', N'" & SqlText(txtName_Lao.Text) & "', N'" & SqlText(txtName_Eng.Text) & "', N'" & SqlText(txtAge_Period.Text) & "', N'" & SqlText(txtQuantity.Text) & "', N'" & SqlText(txtrematk.Text) & "', '" & _
+                             SqlText(txtStff_Id.Text) & "', Getdate(), N'" & SqlText(AllUser.MUserName) & "', '" & SqlText(AllUser.MDServerName) & "')")
+                    MDConnection.Conn.CommitTrans()
+                Catch
+                    MDConnection.Conn.RollbackTrans()
+                    Throw
+                End Try
             End If
 
         End With
@@ -430,7 +437,7 @@ Public Class Frm_Vaccin
     Private Sub AutoNumbe_Baby()
         Dim id As String
         Dim rs As New ADODB.Recordset
-        MDConnection.LoadRs("SELECT top 1 Baby_ID from AP_Brith_Data where Book_id =N'" & SqlText(txtBook_Id.Text) & "' Order by Book_id DESC", rs)
+        MDConnection.LoadRs("SELECT top 1 Baby_ID from AP_Brith_Data where Book_id =N'" & SqlText(txtBook_Id.Text) & "' Order by Baby_ID DESC", rs)
         If rs.RecordCount <> 0 Then
             ' Reads the sequence from the ninth character onward and adds one. This lines up with
             ' the "book.NN" format built below only when the book number is seven characters long;

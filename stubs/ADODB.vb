@@ -8,6 +8,7 @@ Namespace ADODB
 
     Public Class Connection
         Private npg As NpgsqlConnection
+        Private transaction As NpgsqlTransaction
 
         Public Property ConnectionString As String
 
@@ -26,6 +27,19 @@ Namespace ADODB
 
         Public Sub Close()
             If npg IsNot Nothing Then npg.Close()
+        End Sub
+
+        ''' <summary>Npgsql runs every later command on this connection inside the transaction.</summary>
+        Public Sub BeginTrans()
+            transaction = npg.BeginTransaction()
+        End Sub
+
+        Public Sub CommitTrans()
+            transaction.Commit()
+        End Sub
+
+        Public Sub RollbackTrans()
+            transaction.Rollback()
         End Sub
 
         ''' <summary>Runs a statement (or a batch of them) and returns no rows.</summary>
