@@ -277,8 +277,8 @@ Partial Public Class Frm_baby_Check
                 ' AP_Check.Cust_id.
                 CustID = .Fields("Cust_nm").Value.ToString
                 txt_Baby_Name.Text = .Fields("Baby_Name").Value.ToString
-                ' A book with a null birth date makes CDate throw here.
-                DT_Birth.Value = CDate(.Fields("Birth_Date").Value.ToString)
+                ' A book with a null birth date leaves DT_Birth as it was.
+                If .Fields("Birth_Date").Value.ToString <> "" Then DT_Birth.Value = CDate(.Fields("Birth_Date").Value.ToString)
                 Call AutoNumber()
             End If
         End With

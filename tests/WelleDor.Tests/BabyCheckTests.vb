@@ -44,6 +44,8 @@ Public Class BabyCheckTests
     <Fact>
     Public Sub BookWithOneBabyFillsMotherBabyAndNumber()
         Dim f = NewCheck()
+        ' A book with no birth date fills the form all the same.
+        Db.Exec("UPDATE AP_Books SET Birth_Date = NULL WHERE Bill_no = @p1", One)
         Run(Sub()
                 Enter(f.txtBook_Id, One)
                 Assert.Equal({"Mother One", "8810000000017", One & ".01", "Baby One", "8810000000024", One & "-00001"},
