@@ -75,6 +75,7 @@ Partial Public Class Frm_baby_Check
             ' An existing check is replaced by deleting the row and inserting it again, which
             ' resets Get_date to the current time. The insert also leaves Health_Service and
             ' Moving_Service unset, so the updates below must run after it on every save.
+            Dim dWeight As Double = CDbl(txtWeight.Text)
             Conn.Execute("delete from AP_Baby_Check_list WHERE Bill_no= '" & SqlText(txtBill_no.Text) & "'")
             Conn.Execute("INSERT INTO   AP_Baby_Check_list (Bill_no, Vaccin_Date, Book_id, Baby_ID, Bar_Code,Bar_Code_Baby, Baby_Name,M_Name,  Baby_State_id,Baby_State,Baby_State_com, Weight,Eyes_id, Eyes, Eyes_Com,Navel_id,Navel, Navel_Com,Urine_id,Urine,Urine_Com,Excrements_id, Excrements,Excrements_Com,Mother_Powdered_id, Mother_Powdered,Baby_Eat_Mailk, Place_id,Place, Remark,Office, Stff_Id, Get_date, lst_usr, Pc_nm)  VALUES('" & SqlText(txtBill_no.Text) & "'," _
               & " '" & Format(txt_dt.Value, "yyyy-MM-dd") & "'," _
@@ -87,7 +88,7 @@ Partial Public Class Frm_baby_Check
               & " N'" & SqlText(txtBaby_State_id.Text) & "'," _
               & " N'" & SqlText(txtBaby_State.Text) & "'," _
               & " N'" & SqlText(txtBaby_State_Comment.Text) & "'," _
-              & " " & CDbl(txtWeight.Text) & "," _
+              & " " & dWeight & "," _
               & " N'" & SqlText(txtEyes_ID.Text) & "'," _
               & " N'" & SqlText(txtEyes.Text) & "'," _
               & " N'" & SqlText(txtEyes_Comment.Text) & "'," _

@@ -183,6 +183,12 @@ Public Class BabyCheckTests
         Assert.Equal({Twins & "-00001"}, rows.Select(Function(r) r("bill_no")))
         Assert.Equal({3100D, "b"}, {rows(0)("weight"), rows(0)("navel_id")})
         Assert.Equal("3,100", Db.Scalar("SELECT Weight FROM AP_Baby_Check WHERE Book_id = @p1", Twins))
+        ' A weight that can't be read stops the save before the saved visit is deleted.
+        Assert.ThrowsAny(Of Exception)(Sub() Messages(Sub()
+                                                          g.txtWeight.Text = ""
+                                                          g.BtnSave.PerformClick()
+                                                      End Sub))
+        Assert.Equal(3100D, Db.Scalar("SELECT Weight FROM AP_Baby_Check_list WHERE Book_id = @p1", Twins))
     End Sub
 
     <Fact>
