@@ -90,7 +90,7 @@ Partial Public Class Frm_baby_Check
     Private Sub AutoNumbe_Baby()
         Dim Str As String
         Dim Rs As New ADODB.Recordset
-        LoadRs("SELECT top 1 Baby_ID from AP_Brith_Data where Book_id =N'" & Replace(txtBook_Id.Text, "'", "''") & "' Order by Book_id DESC", Rs)
+        LoadRs("SELECT top 1 Baby_ID from AP_Brith_Data where Book_id =N'" & Replace(txtBook_Id.Text, "'", "''") & "' Order by Baby_ID DESC", Rs)
         If Rs.RecordCount <> 0 Then
             ' Mid takes the Baby_ID characters from position 9 onward, which is the suffix after
             ' the dot when the book ID is 7 characters long. For example, "ABC1234.03" gives "03",
