@@ -44,7 +44,7 @@ Module SaveImageToSQL
             Dim fs As New FileStream(My.Forms.FrmAirline_Info.OpenFileDialog1.FileName, FileMode.Open, FileAccess.Read)
             Dim br As New BinaryReader(fs)
 
-            Dim imgbyte As Byte() = New Byte(CInt(fs.Length)) {}
+            Dim imgbyte As Byte() = New Byte(CInt(fs.Length) - 1) {}
             br.Read(imgbyte, 0, CInt(fs.Length))
             fs.Close()
             con.Open()

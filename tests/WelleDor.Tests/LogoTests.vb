@@ -52,8 +52,7 @@ Public Class LogoTests
         Choose(f, png)
         Assert.Equal(New Size(8, 6), Run(Function() f.PictureBox1.Image.Size))
         Assert.Empty(Messages(Sub() f.BtnSave.PerformClick()))
-        ' The module stores the file with one byte more, as its own code does.
-        Assert.Equal(IO.File.ReadAllBytes(png).Concat({CByte(0)}).ToArray(), Db.Scalar("SELECT com_Logo FROM AP_Airline_info WHERE ID = 'APIS'"))
+        Assert.Equal(IO.File.ReadAllBytes(png), Db.Scalar("SELECT com_Logo FROM AP_Airline_info WHERE ID = 'APIS'"))
     End Sub
 
     <Fact>
