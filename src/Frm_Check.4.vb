@@ -44,9 +44,7 @@ Partial Public Class Frm_Check
             ' Since the row is rebuilt from scratch, any column missing from the INSERT list
             ' starts from its default. The UPDATEs below that run only when a box is checked
             ' therefore never leave values from an earlier save.
-            Conn.Execute("delete from AP_Check_list WHERE bill_no= '" & SqlText(Me.txtBill_no.Text) & "'")
-
-            Conn.Execute("INSERT INTO AP_Check_list ( Bill_no, Bill_Dt, Stff_Id, Book_id, Bar_Code, M_Name, Mobile," & _
+            Dim sqlInsert As String = "INSERT INTO AP_Check_list ( Bill_no, Bill_Dt, Stff_Id, Book_id, Bar_Code, M_Name, Mobile," & _
                       " Weight, Blood_Pressure,Blood_Pressure2, Pregn_Age, Uterus_Heigth,Position_ID, Position,Position_Other," & _
                       " HearthBeat,Baby_Move_ID, Baby_Move,      Other_State, Recomment,Docter, Doctor_Place_id,Doctor_Place, Remark,Count_Check,Office	, Get_date, lst_usr, Pc_nm) " & _
                       " VALUES('" & SqlText(Me.txtBill_no.Text) & "', '" & Format(Me.txt_dt.Value, "yyyy-MM-dd") & "', '" & SqlText(Me.txtStff_Id.Text) & "', N'" & SqlText(Me.txtBook_Id.Text) & "', N'" & SqlText(Me.txtBar_Code.Text) & "'," & _
@@ -55,7 +53,9 @@ Partial Public Class Frm_Check
                       " " & CDbl(Me.txt_Uterus_Heigth.Text) & ", N'" & SqlText(Me.txt_Position_ID.Text) & "', N'" & SqlText(Me.txt_Position.Text) & "', N'" & SqlText(Me.txt_Position_Other.Text) & "'," & _
                        " N'" & SqlText(Me.txt_HearthBeat.Text) & "', N'" & SqlText(Me.txt_Baby_Move_ID.Text) & "', " & "" & _
                        "N'" & SqlText(Me.txt_Baby_Move.Text) & "', N'" & SqlText(Me.txt_Other_State.Text) & "', N'" & SqlText(Me.txt_Doc_Remark.Text) & "', N'" & SqlText(Me.txtdocter.Text) & "', N'" & SqlText(Me.txt_Place_ID.Text) & "', N'" & SqlText(Me.txt_Place.Text) & "'" & _
-                       ", N'" & SqlText(Me.txtrematk.Text) & "', " & CDbl(Me.txtcount.Text) & ", N'" & SqlText(AllUser.MDST) & "', Getdate(), N'" & SqlText(AllUser.MUserName) & "', '" & SqlText(AllUser.MDServerName) & "')")
+                       ", N'" & SqlText(Me.txtrematk.Text) & "', " & CDbl(Me.txtcount.Text) & ", N'" & SqlText(AllUser.MDST) & "', Getdate(), N'" & SqlText(AllUser.MUserName) & "', '" & SqlText(AllUser.MDServerName) & "')"
+            Conn.Execute("delete from AP_Check_list WHERE bill_no= '" & SqlText(Me.txtBill_no.Text) & "'")
+            Conn.Execute(sqlInsert)
 
             End If
 

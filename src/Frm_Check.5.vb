@@ -44,15 +44,14 @@ Partial Public Class Frm_Check
                 ' An existing visit for this book is replaced by deleting its row and inserting a
                 ' new one. Each Execute runs on its own. Every column not named in the INSERT
                 ' comes back NULL, so all the UPDATEs below must run after it to refill them.
-                Conn.Execute("delete from AP_Check WHERE Book_id= '" & SqlQuote(txtBook_Id.Text) & "'")
-
-                ' CDbl runs while this string is built, after the delete above has already
-                ' executed. An empty or non-numeric weight or pregnancy age throws here with the
-                ' old row gone. Both CDbl and the & concatenation follow the current culture's
-                ' decimal separator.
-                Conn.Execute("INSERT INTO AP_Check ( Bill_no, Bill_Dt, Stff_Id, Book_id, Bar_Code, M_Name, Mobile, Weight, Blood_Pressure, Pregn_Age, Uterus_Heigth, Position, HearthBeat, Baby_Move, " & _
+                ' CDbl runs while this string is built, before the delete below, so an empty or
+                ' non-numeric weight or pregnancy age throws with the old row still there. Both CDbl
+                ' and the & concatenation follow the current culture's decimal separator.
+                Dim sqlInsert As String = "INSERT INTO AP_Check ( Bill_no, Bill_Dt, Stff_Id, Book_id, Bar_Code, M_Name, Mobile, Weight, Blood_Pressure, Pregn_Age, Uterus_Heigth, Position, HearthBeat, Baby_Move, " & _
                      "     Anaemic, Other_State, Recomment, Doctor_Place_id,Doctor_Place, Remark,Office" & vbTab & ", Get_date, lst_usr, Pc_nm) " & _
-                     " VALUES('" & SqlQuote(txtBill_no.Text) & "', '" & Format(txt_dt.Value, "yyyy-MM-dd") & "', '" & SqlQuote(txtStff_Id.Text) & "', N'" & SqlQuote(txtBook_Id.Text) & "', N'" & SqlQuote(txtBar_Code.Text) & "', N'" & SqlQuote(txtName.Text) & "', N'" & SqlQuote(txt_Mobile.Text) & "', " & CDbl(txt_Weight.Text) & ", N'" & SqlQuote(txt_Blood_Pressure.Text) & "', " & CDbl(txt_Pregn_Age.Text) & ", N'" & SqlQuote(txt_Uterus_Heigth.Text) & "', N'" & SqlQuote(txt_Position.Text) & "', N'" & SqlQuote(txt_HearthBeat.Text) & "', N'" & SqlQuote(txt_Baby_Move.Text) & "', N'" & SqlQuote(txt_Anaemic1.Text) & "', N'" & SqlQuote(txt_Other_State.Text) & "', N'" & SqlQuote(txt_Doc_Remark.Text) & "', N'" & SqlQuote(txt_Place_ID.Text) & "', N'" & SqlQuote(txt_Place.Text) & "', N'" & SqlQuote(txtrematk.Text) & "', N'" & SqlQuote(MDST) & "', Getdate(), N'" & SqlQuote(MUserName) & "', '" & SqlQuote(MDServerName) & "')")
+                     " VALUES('" & SqlQuote(txtBill_no.Text) & "', '" & Format(txt_dt.Value, "yyyy-MM-dd") & "', '" & SqlQuote(txtStff_Id.Text) & "', N'" & SqlQuote(txtBook_Id.Text) & "', N'" & SqlQuote(txtBar_Code.Text) & "', N'" & SqlQuote(txtName.Text) & "', N'" & SqlQuote(txt_Mobile.Text) & "', " & CDbl(txt_Weight.Text) & ", N'" & SqlQuote(txt_Blood_Pressure.Text) & "', " & CDbl(txt_Pregn_Age.Text) & ", N'" & SqlQuote(txt_Uterus_Heigth.Text) & "', N'" & SqlQuote(txt_Position.Text) & "', N'" & SqlQuote(txt_HearthBeat.Text) & "', N'" & SqlQuote(txt_Baby_Move.Text) & "', N'" & SqlQuote(txt_Anaemic1.Text) & "', N'" & SqlQuote(txt_Other_State.Text) & "', N'" & SqlQuote(txt_Doc_Remark.Text) & "', N'" & SqlQuote(txt_Place_ID.Text) & "', N'" & SqlQuote(txt_Place.Text) & "', N'" & SqlQuote(txtrematk.Text) & "', N'" & SqlQuote(MDST) & "', Getdate(), N'" & SqlQuote(MUserName) & "', '" & SqlQuote(MDServerName) & "')"
+                Conn.Execute("delete from AP_Check WHERE Book_id= '" & SqlQuote(txtBook_Id.Text) & "'")
+                Conn.Execute(sqlInsert)
 
 
             End If

@@ -305,10 +305,11 @@ Public Class Frm_baby_Chart
             CDbl(txtWeight.Text) & ", " & CDbl(txtHeight.Text) & ", N'" & SqlText(txtrematk.Text) & "', '" & SqlText(txtStff_Id.Text) & "', N'" & AllUser.MDST & "', Getdate(), N'" & AllUser.MUserName & "', '" & AllUser.MDServerName & "')")
 
         Else
-            Conn.Execute("delete from  AP_Baby_Chart WHERE  Baby_ID= '" & SqlText(txtbaby_id.Text) & "' and  DT_in='" & Format$(txt_dt.Value, "yyyy-MM-dd") & "'")
-            Conn.Execute("INSERT INTO  AP_Baby_Chart ( DT_in,Birth_Date, Book_id, Baby_ID, Bar_Code, Bar_Code_Baby, Weight,Height,Remark, Stff_Id,office, Get_date, lst_usr, Pc_nm)  " & _
+            Dim sqlInsert As String = "INSERT INTO  AP_Baby_Chart ( DT_in,Birth_Date, Book_id, Baby_ID, Bar_Code, Bar_Code_Baby, Weight,Height,Remark, Stff_Id,office, Get_date, lst_usr, Pc_nm)  " & _
                 "VALUES('" & Format$(txt_dt.Value, "yyyy-MM-dd") & "', '" & Format$(Birth_DT.Value, "yyyy-MM-dd") & "', N'" & SqlText(txtBook_Id.Text) & "', N'" & SqlText(txtbaby_id.Text) & "', N'" & SqlText(txtBar_Code.Text) & "', N'" & SqlText(txtBaby_Barcode.Text) & "', " & _
-            CDbl(txtWeight.Text) & ", " & CDbl(txtHeight.Text) & ", N'" & SqlText(txtrematk.Text) & "', '" & SqlText(txtStff_Id.Text) & "', N'" & AllUser.MDST & "', Getdate(), N'" & AllUser.MUserName & "', '" & AllUser.MDServerName & "')")
+            CDbl(txtWeight.Text) & ", " & CDbl(txtHeight.Text) & ", N'" & SqlText(txtrematk.Text) & "', '" & SqlText(txtStff_Id.Text) & "', N'" & AllUser.MDST & "', Getdate(), N'" & AllUser.MUserName & "', '" & AllUser.MDServerName & "')"
+            Conn.Execute("delete from  AP_Baby_Chart WHERE  Baby_ID= '" & SqlText(txtbaby_id.Text) & "' and  DT_in='" & Format$(txt_dt.Value, "yyyy-MM-dd") & "'")
+            Conn.Execute(sqlInsert)
 
         End If
         rs9 = Nothing
@@ -339,10 +340,11 @@ Public Class Frm_baby_Chart
                         "VALUES('" & SqlText(txtBill_no.Text) & "', '" & Format$(txt_dt.Value, "yyyy-MM-dd") & "', N'" & SqlText(txtBook_Id.Text) & "', N'" & SqlText(txtbaby_id.Text) & "', N'" & SqlText(txtBar_Code.Text) & "', N'" & SqlText(txtBaby_Barcode.Text) & "', N'" & SqlText(txt_Baby_Name.Text) & "', N'" & SqlText(txtName.Text) & "', N'" & SqlText(txtSymptom.Text) & "', N'" & SqlText(txtRecommend.Text) & "', N'" & SqlText(txt_Place.Text) & "', " & _
                     CDbl(txtWeight.Text) & ", " & CDbl(txtHeight.Text) & ", N'" & SqlText(txtrematk.Text) & "', '" & SqlText(txtStff_Id.Text) & "', N'" & AllUser.MDST & "', Getdate(), N'" & AllUser.MUserName & "', '" & AllUser.MDServerName & "')")
         Else
-            Conn.Execute("delete from AP_Baby_Follow_Up_List WHERE Bill_no= '" & SqlText(txtBill_no.Text) & "'")
-            Conn.Execute("INSERT INTO   AP_Baby_Follow_Up_List (Bill_no, Check_Date, Book_id, Baby_ID, Bar_Code,Bar_Code_Baby,Baby_Name, M_Name, Symptom, Recommend, Place,Weight,Height, Remark, Stff_Id,office, Get_date, lst_usr, Pc_nm)  " & _
+            Dim sqlInsert As String = "INSERT INTO   AP_Baby_Follow_Up_List (Bill_no, Check_Date, Book_id, Baby_ID, Bar_Code,Bar_Code_Baby,Baby_Name, M_Name, Symptom, Recommend, Place,Weight,Height, Remark, Stff_Id,office, Get_date, lst_usr, Pc_nm)  " & _
                           "VALUES('" & SqlText(txtBill_no.Text) & "', '" & Format$(txt_dt.Value, "yyyy-MM-dd") & "', N'" & SqlText(txtBook_Id.Text) & "', N'" & SqlText(txtbaby_id.Text) & "', N'" & SqlText(txtBar_Code.Text) & "', N'" & SqlText(txtBaby_Barcode.Text) & "', N'" & SqlText(txt_Baby_Name.Text) & "', N'" & SqlText(txtName.Text) & "', N'" & SqlText(txtSymptom.Text) & "', N'" & SqlText(txtRecommend.Text) & "', N'" & SqlText(txt_Place.Text) & "', " & _
-                      CDbl(txtWeight.Text) & ", " & CDbl(txtHeight.Text) & ", N'" & SqlText(txtrematk.Text) & "', '" & SqlText(txtStff_Id.Text) & "', N'" & AllUser.MDST & "', Getdate(), N'" & AllUser.MUserName & "', '" & AllUser.MDServerName & "')")
+                      CDbl(txtWeight.Text) & ", " & CDbl(txtHeight.Text) & ", N'" & SqlText(txtrematk.Text) & "', '" & SqlText(txtStff_Id.Text) & "', N'" & AllUser.MDST & "', Getdate(), N'" & AllUser.MUserName & "', '" & AllUser.MDServerName & "')"
+            Conn.Execute("delete from AP_Baby_Follow_Up_List WHERE Bill_no= '" & SqlText(txtBill_no.Text) & "'")
+            Conn.Execute(sqlInsert)
 
         End If
         RS11 = Nothing

@@ -210,6 +210,13 @@ Public Class CheckTests
         Dim v = Db.Rows("SELECT Bill_no, Weight, Count_Check FROM AP_Check_list WHERE Book_id = @p1", Book).Single()
         Assert.Equal({Book & "-00001", 62D, 1D}, {v("bill_no"), v("weight"), CDec(v("count_check"))})
         Assert.Equal(62D, Db.Scalar("SELECT Weight FROM AP_Check WHERE Book_id = @p1", Book))
+        ' A weight that can't be read stops the save before the saved visit is deleted.
+        f = Open(Of Frm_Check)("Open saved", "Antenatal visit", Book & "-00001")
+        Assert.ThrowsAny(Of Exception)(Sub() Messages(Sub()
+                                                          f.txt_Weight.Text = ""
+                                                          f.BtnSave.PerformClick()
+                                                      End Sub))
+        Assert.Equal(62D, Db.Scalar("SELECT Weight FROM AP_Check WHERE Book_id = @p1", Book))
     End Sub
 
     <Fact>
