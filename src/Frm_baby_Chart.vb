@@ -205,7 +205,7 @@ Public Class Frm_baby_Chart
                 ' tests it only for being empty.
                 AllUser.CustID = .Fields("Cust_nm").Value.ToString
                 txt_Baby_Name.Text = .Fields("Baby_Name").Value.ToString
-                Birth_DT.Value = .Fields("Birth_Date").Value.ToString
+                If .Fields("Birth_Date").Value.ToString <> "" Then Birth_DT.Value = .Fields("Birth_Date").Value.ToString
                 ' The bill number depends on txtBook_Id, so it is renumbered only after the book
                 ' is loaded.
                 AutoNumber()

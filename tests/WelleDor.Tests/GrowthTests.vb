@@ -32,6 +32,8 @@ Public Class GrowthTests
     <Fact>
     Public Sub FindByBookFillsTheOnlyBabyAndListsTwinsToPick()
         Dim f = Open(Of Frm_baby_Chart)("Growth", "(Measurement)")
+        ' A book with no birth date lists its babies all the same.
+        Db.Exec("UPDATE AP_Books SET Birth_Date = NULL WHERE Bill_no = 'GRW-2'")
         Run(Sub()
                 f.txtBook_Id.Text = "GRW-1"
                 Press(f.txtBook_Id, Keys.Enter)
