@@ -14,9 +14,8 @@ Public Class FrmHealth
 
     Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
         Dim xx, yy As Integer
-        ' MousePosition is in screen coordinates, not relative to the form or the picture.
-        xx = System.Windows.Forms.Control.MousePosition.X
-        yy = System.Windows.Forms.Control.MousePosition.Y
+        xx = Me.PointToClient(MousePosition).X
+        yy = Me.PointToClient(MousePosition).Y
         LBW1.Left = xx
         LBW1.Top = yy
     End Sub
