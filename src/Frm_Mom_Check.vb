@@ -572,7 +572,7 @@ Public Class Frm_Mom_Check
     Private Sub AutoNumbe_Baby()
         Dim rs As New Recordset
         Dim str As String
-        LoadRs("SELECT top 1 Baby_ID from AP_Brith_Data where Book_id =N'" & SqlText(txtBook_Id.Text) & "' Order by Book_id DESC", rs)
+        LoadRs("SELECT top 1 Baby_ID from AP_Brith_Data where Book_id =N'" & SqlText(txtBook_Id.Text) & "' Order by Baby_ID DESC", rs)
         If rs.RecordCount <> 0 Then
 
 

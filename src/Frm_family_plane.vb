@@ -429,7 +429,7 @@ Public Class Frm_family_plane
     Private Sub AutoNumbe_Baby()
         Dim rs As New ADODB.Recordset
         Dim str As String
-        LoadRs("SELECT top 1 Baby_ID from AP_Brith_Data where Book_id =N'" & SqlText(txtBook_Id.Text) & "' Order by Book_id DESC", rs)
+        LoadRs("SELECT top 1 Baby_ID from AP_Brith_Data where Book_id =N'" & SqlText(txtBook_Id.Text) & "' Order by Baby_ID DESC", rs)
         If Not rs.RecordCount = 0 Then
             str = Format(Val(Mid(rs.Fields("Baby_ID").Value, 9, 10)) + 1, "00")
         Else
