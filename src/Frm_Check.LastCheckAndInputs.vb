@@ -593,7 +593,6 @@ Partial Public Class Frm_Check
     Private Sub Cmb_Prov_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmb_Prov.SelectedIndexChanged
         Dim sql As String
 
-        Cmb_Prov.Items.Clear()
         sql = "Select *  From AP_Province Where   PV_nm=N'" & SqlQuote(Trim(Cmb_Prov.Text)) & "'"
         LoadRs(sql, rs)
 

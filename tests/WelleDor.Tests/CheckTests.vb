@@ -111,6 +111,7 @@ Public Class CheckTests
                 f.txt_Place.Text = "ໂຮງໝໍແຂວງ"
                 Assert.Equal("2", f.txt_Place_ID.Text)
                 Assert.Equal("01", f.txtProv_id.Text)
+                Assert.Equal("ນະຄອນຫຼວງວຽງຈັນ", f.Cmb_Prov.SelectedItem)
                 f.txt_Place.Text = "ໂຮງໝໍເມືອງ"
                 Assert.Equal("3", f.txt_Place_ID.Text)
                 f.Cmb_HDist.SelectedIndex = 1
