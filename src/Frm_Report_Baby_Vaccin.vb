@@ -508,7 +508,8 @@ Public Class Frm_Report_Baby_Vaccin
 
     ''' <summary>
     ''' Resolves the vaccine id from the English name shown in the combo. When no row matches,
-    ''' txt_Vaccin_id keeps its previous value and vacin_1 is rebuilt from that value.
+    ''' txt_Vaccin_id keeps its previous value and vacin_1 is rebuilt from that value. The "all"
+    ''' entry at index 0 sets no vaccine filter.
     ''' </summary>
     Private Sub txtMother_Powdered_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmb_Vaccin.SelectedIndexChanged
         Dim Rscc As New ADODB.RecordsetClass
@@ -518,7 +519,11 @@ Public Class Frm_Report_Baby_Vaccin
         End If
         ' This sets the filter whatever the state of Chk_Vaccin, which is why Load clears vacin_1
         ' after the first selection.
-        vacin_1 = " and AP_Baby_Vaccin.Vaccin_ID=N'" & SqlText(txt_Vaccin_id.Text) & "'"
+        If Cmb_Vaccin.SelectedIndex = 0 Then
+            vacin_1 = ""
+        Else
+            vacin_1 = " and AP_Baby_Vaccin.Vaccin_ID=N'" & SqlText(txt_Vaccin_id.Text) & "'"
+        End If
     End Sub
 
     ''' <summary>

@@ -235,7 +235,7 @@ Public Class Frm_Report_Brith
                     " dbo.AP_District ON dbo.AP_Books.Dt_ID = dbo.AP_District.Dt_id LEFT OUTER JOIN " & _
                     "  dbo.AP_LocationBk ON dbo.AP_Books.Book_id = dbo.AP_LocationBk.BK_ID CROSS JOIN       " & _
                     " dbo.AP_Office  WHERE 1=1  " & _
-                     Sql & " " & Place & "  " & Baby_but & "  " & vacin_1 & "  " & vacin_2 & " " & vitamin & "" & Milk_1H & "" & Baby_Daeth & "  " & Mom_Daeth & "" & Baby2500g & "" & down32 & "" & noTools & " " & Phatus & "  order by AP_Brith_Data_List.Brith_no "
+                     Sql & " " & Place & "  " & Baby_but & "  " & vacin_1 & "  " & vacin_2 & " " & vitamin & "" & vitaminK & "" & Milk_1H & "" & Baby_Daeth & "  " & Mom_Daeth & "" & Baby2500g & "" & down32 & "" & noTools & " " & Phatus & "  order by AP_Brith_Data_List.Brith_no "
             MDConnection.LoadRs(StrSql, RSC)
             If RsBrith_Money_List.RecordCount = 0 Then
                 MsgBox("Data empty", MsgBoxStyle.Information, "Check")

@@ -161,6 +161,9 @@ Public Class ReportBabyTests
             End Sub)
         r = Preview(f.Button3)
         Assert.Equal({"ວັກຊີນ 03.01"}, Column(r, "Name_Lao"))
+        ' Back to "all": every vaccine again.
+        Run(Sub() f.Cmb_Vaccin.SelectedIndex = 0)
+        Assert.Equal(2, Preview(f.Button3).DataSource.Rows.Count)
         ' The next appointment day.
         Db.Exec("UPDATE AP_Baby_Vaccin SET Next_Day = '2013-11-09' WHERE Vaccin_Date = '2013-10-09'")
         Run(Sub()
@@ -270,7 +273,11 @@ Public Class ReportBabyTests
         Assert.Equal(" ລາຍການຂໍ້ມູນການເກີດ ", Text(r, "Text3"))
         Assert.Equal(Period(#10/1/2013#, #10/31/2013#), Text(r, "T1"))
         Assert.Equal({"RB-B1", "RB-B2"}, Column(r, "Brith_no"))
+        Db.Exec("UPDATE AP_Brith_Data_list SET VitaminK = 1 WHERE Brith_no = 'RB-B2'")
+        Run(Sub() f.Chk_VitaminK.Checked = True)
+        Assert.Equal({"RB-B2"}, Column(Preview(f.Button3), "Brith_no"))
         Run(Sub()
+                f.Chk_VitaminK.Checked = False
                 f.Cmb_group.SelectedIndex = 1
                 f.ChkBaby_Daerth.Checked = True
             End Sub)
