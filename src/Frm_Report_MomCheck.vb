@@ -118,14 +118,16 @@ Public Class Frm_Report_MomCheck
     ''' <summary>
     ''' Rebuilds Place and Place2 before querying. When Chk_Place is clear they come from the login
     ''' mode. Otherwise they come from the Panel2 boxes, where a later ticked box overrides an
-    ''' earlier one: district over province over central. The handler then runs one of four reports,
-    ''' chosen by RadioButton1, RadioButton2, RadioButton5, or otherwise RadioButton6.
+    ''' earlier one: health service over district over province over central. The handler then
+    ''' runs one of four reports, chosen by RadioButton1, RadioButton2, RadioButton5, or otherwise
+    ''' RadioButton6.
     ''' </summary>
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         If Chk_Place.Checked = False Then
             If FrmLogin.RadioButton1.Checked = True Then
 
                 Place = " and AP_Check_List.Health_Service_id=" & "'" & SqlText(FrmLogin.txtHost_id.Text) & "'" & " and AP_Check_List.office=" & "'" & SqlText(FrmLogin.txt_Bk_ID.Text) & "'" & " "
+                Place2 = " and AP_Check.Health_Service_id=" & "'" & SqlText(FrmLogin.txtHost_id.Text) & "'" & " and AP_Check.office=" & "'" & SqlText(FrmLogin.txt_Bk_ID.Text) & "'" & " "
                 Location_nm = FrmWelleDor.Label1.Text
             End If
             If FrmLogin.RadioButton2.Checked = True Then
@@ -196,6 +198,15 @@ Public Class Frm_Report_MomCheck
                     Location_nm = "ໂຮງໝໍເມືອງ " & Cmb_HDist.Text
 
 
+                End If
+            End If
+            If Chk_Health_Service.Checked = True Then
+                If Cmb_Health_Service.SelectedIndex = 0 Then
+                    Place = " and AP_Check_List.Doctor_Place_id=4"
+                    Place2 = " and AP_Check.Doctor_Place_id=4"
+                Else
+                    Place = " and AP_Check_List.Health_Service_id=" & "'" & SqlText(txt_Health_Service_id.Text) & "'"
+                    Place2 = " and AP_Check.Health_Service_id=" & "'" & SqlText(txt_Health_Service_id.Text) & "'"
                 End If
             End If
         End If
@@ -556,18 +567,19 @@ Public Class Frm_Report_MomCheck
                     "group by  Doctor_Place_id,Health_Service_id,   " & _
                     " Moving_Service_id,Moving_Service  ")
             Else
-                ' Any Panel2 selection other than chk_Center reads Doctor_Place_id '2' here.
+                ' Any Panel2 selection other than chk_Center reads the level of its most specific
+                ' ticked box: health service 4, district 3, otherwise province 2.
                 Conn.Execute("  insert into RPT_Momcheck(Place_id,Place,Health_Service_id,Health_Service,Moving_Service_id,Moving_Service,lst_usr,office) " & _
                      "  select Doctor_Place_id,'',Health_Service_id,  " & _
                      " '',Moving_Service_id,Moving_Service ,N'" & Replace(MUserName, "'", "''") & "',''  from AP_Check_List where 1=1 and " & _
-                     " Doctor_Place_id='2'  " & " " & Sql & " " & Place & " " & _
+                     " Doctor_Place_id='" & IIf(Chk_Health_Service.Checked, 4, IIf(Chk_HDist.Checked, 3, 2)) & "'  " & " " & Sql & " " & Place & " " & _
                      "group by  Doctor_Place_id,Health_Service_id,   " & _
                      " Moving_Service_id,Moving_Service  ")
             End If
         Else
 
-            ' Without Chk_Place, only login RadioButton1 reads level '1'. Every other login mode
-            ' reads level '2'.
+            ' Without Chk_Place, login RadioButton1 reads level '1'. The other login modes read
+            ' the level of their scope: health service 4, district 3, province 2.
             If FrmLogin.RadioButton1.Checked = True Then
 
                 Conn.Execute("  insert into RPT_Momcheck(Place_id,Place,Health_Service_id,Health_Service,Moving_Service_id,Moving_Service,lst_usr,office) " & _
@@ -581,7 +593,7 @@ Public Class Frm_Report_MomCheck
                 Conn.Execute("  insert into RPT_Momcheck(Place_id,Place,Health_Service_id,Health_Service,Moving_Service_id,Moving_Service,lst_usr,office) " & _
                      "  select Doctor_Place_id,'',Health_Service_id,  " & _
                      " '',Moving_Service_id,Moving_Service ,N'" & Replace(MUserName, "'", "''") & "',''  from AP_Check_List where 1=1 and " & _
-                     " Doctor_Place_id='2'  " & " " & Sql & " " & Place & " " & _
+                     " Doctor_Place_id='" & IIf(FrmLogin.CheckBox2.Checked, 4, IIf(FrmLogin.CheckBox1.Checked, 3, 2)) & "'  " & " " & Sql & " " & Place & " " & _
                      "group by  Doctor_Place_id,Health_Service_id,   " & _
                      " Moving_Service_id,Moving_Service  ")
             End If

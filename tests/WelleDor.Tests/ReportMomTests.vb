@@ -99,6 +99,7 @@ Public Class ReportMomTests
         Visit("RM-V3", "RM-B2", #11/6/2013#, 3)
         LastVisit("RM-B1", #10/5/2013#, 4)
         LastVisit("RM-B3", #10/7/2013#, 2, level:=5)
+        LastVisit("RM-B4", #10/7/2013#, 2, level:=5, place:="0102")      ' not the login's place
         Dim f = Open(Of Frm_Report_MomCheck)("Reports", "Antenatal")
         Run(Sub()
                 f.RadioButton2.Checked = True
@@ -157,6 +158,17 @@ Public Class ReportMomTests
                              Assert.Equal("admin", r("lst_usr"))
                          End Sub)
         Assert.Equal({10000D, 5000D}, rows.Select(Function(r) CDec(r("money_check"))))
+        ' A district chosen in the place panel counts its district hospital's checks.
+        Visit("RM-V5", "RM-B1", #10/9/2013#, 1, level:=3)
+        Run(Sub()
+                f.chk_Center.Checked = False
+                f.Chk_HPro.Checked = True
+                f.TxtPV_NM.SelectedIndex = 1
+                f.Chk_HDist.Checked = True
+                f.Cmb_HDist.SelectedIndex = 1
+            End Sub)
+        Assert.NotNull(Preview(f.Button3))
+        Assert.Equal({"0101|ຈັນທະບູລີ|1"}, Db.Rows("SELECT * FROM RPT_Momcheck").Select(Function(r) r("health_service_id") & "|" & r("health_service") & "|" & r("qty_check")))
     End Sub
 
     <Fact>
@@ -270,6 +282,10 @@ Public Class ReportMomTests
         Dim rpt = Preview(f.Button3)
         Assert.Equal({"RM-V1"}, Column(rpt, "bill_no"))
         Assert.Equal("ໂຮງໝໍ ເມືອງຈັນທະບູລີ ນະຄອນຫຼວງວຽງຈັນ", Text(rpt, "Text13"))
+        ' Ticking health service, with its "all", gives the health services' visits.
+        Visit("RM-V4", "RM-B1", #10/8/2013#, 4, level:=4)
+        Run(Sub() f.Chk_Health_Service.Checked = True)
+        Assert.Equal({"RM-V4"}, Column(Preview(f.Button3), "bill_no"))
     End Sub
 
     <Fact>
