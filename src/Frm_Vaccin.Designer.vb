@@ -296,6 +296,7 @@ Partial Class Frm_Vaccin
         Me.Button2.TabIndex = 431
         Me.Button2.Text = "..."
         Me.Button2.UseVisualStyleBackColor = True
+        Me.Button2.Visible = False
         '
         'Label7
         '

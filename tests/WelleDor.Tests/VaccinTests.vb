@@ -33,6 +33,13 @@ Public Class VaccinTests
         Run(Sub() Fill(f, "ບີຊີຈີ", "", "0-1", "1 dose", "r"))
         Assert.Equal({"ກະລຸນາໃສ່ຊື່ຢາກ່ອນ !"}, Messages(Sub() f.BtnSave.PerformClick()))
         Assert.Equal(0L, Db.Scalar("SELECT count(*) FROM AP_Vaccin_Category"))
+        ' The book search left on the form opens no book picker, which would write a mother's name here.
+        Dim picker = False
+        Dialogs(Sub() f.Button2.PerformClick(), Sub(p)
+                                                     picker = True
+                                                     p.Close()
+                                                 End Sub)
+        Assert.False(picker)
 
         Assert.Equal({"Save complete!"}, Messages(Sub()
                                                       f.txtName_Eng.Text = "BCG"
