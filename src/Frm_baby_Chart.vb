@@ -391,9 +391,11 @@ Public Class Frm_baby_Chart
                 ' They are appended after "WHERE 1=1", so each must keep that leading AND and
                 ' quote its value with SqlText.
                 AllUser.Book_id = " AND AP_Books.Bar_Code=N'" & SqlText(txtBar_Code.Text) & "'"
+                txtBook_Id.Text = ""
                 LoadData_BK()
                 ' Must run after LoadData_BK. The baby filter is built from txtBook_Id, which the
-                ' barcode lookup has just filled with the book's Bill_no.
+                ' barcode lookup has just filled with the book's Bill_no, or left empty when no
+                ' book has the code.
                 AllUser.Baby_id = " AND AP_Brith_Data_List.Book_id=N'" & SqlText(txtBook_Id.Text) & "'"
                 LoadData_Baby()
                 txtBar_Code.SelectAll()

@@ -216,9 +216,10 @@ Partial Public Class Frm_baby_Check
                 ' Book_id and Baby_id are filter fragments that the load routines read, so they
                 ' must be assigned before each load.
                 Book_id = " AND AP_Books.Bar_Code=N'" & SqlText(txtBar_Code.Text) & "'"
+                txtBook_Id.Text = ""
                 LoadData_BK()
-                ' Baby_id is built from txtBook_Id after LoadData_BK has run, so it uses whatever
-                ' book id that call leaves in the box.
+                ' Baby_id is built from txtBook_Id after LoadData_BK has run: the book's Bill_no,
+                ' or empty when no book has the code.
                 Baby_id = " AND AP_Brith_Data_list.Book_id=N'" & SqlText(txtBook_Id.Text) & "'"
                 LoadData_Baby()
                 ' Selecting the text lets the next scan overwrite it.

@@ -99,6 +99,12 @@ Public Class BabyCheckTests
         Run(Sub() f.BtnAddNew.PerformClick())
         Dialogs(Sub() f.Button2.PerformClick(), Sub(picker) DirectCast(picker, FrmBaby_item).Button1.PerformClick())
         Run(Sub() Assert.Equal("", f.txtBook_Id.Text))
+        ' A code of no book, after a book was found, finds no baby.
+        Run(Sub()
+                Enter(f.txtBook_Id, One)
+                Enter(f.txtBar_Code, "8810000000099")
+                Assert.Equal({"", "8810000000099"}, {f.txtBook_Id.Text, f.txtBar_Code.Text})
+            End Sub)
     End Sub
 
     <Fact>

@@ -68,6 +68,10 @@ Public Class GrowthTests
                 Press(f.txtBaby_Barcode, Keys.Enter)
                 Assert.Equal({"GRW-1", "GRW-1.01"}, {f.txtBook_Id.Text, f.txtbaby_id.Text})
                 Assert.Equal(New Date(2026, 1, 12), f.Birth_DT.Value.Date)
+                ' A code of no book finds no child.
+                f.txtBar_Code.Text = "GRWBC9"
+                Press(f.txtBar_Code, Keys.Enter)
+                Assert.Equal({"", "GRWBC9"}, {f.txtBook_Id.Text, f.txtBar_Code.Text})
                 f.txtBar_Code.Text = "GRWBC2"
                 Press(f.txtBar_Code, Keys.Enter)
                 Assert.Equal(3, f.FG2.Rows)
